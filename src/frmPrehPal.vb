@@ -195,7 +195,7 @@ Public Class frmPrehPal
     ''' </summary>
     Private Sub btnOdstranit_Click(sender As Object, e As EventArgs) Handles btnOdstranit.Click
         'validace množství 0:
-        If CDouble(tbMnozPa.Text) <> 0 Then
+        If CDbl(tbMnozPa.Text) <> 0 Then
             'velmi malá bezpečnostní brzda proti nezkušenému člověku 
             MsgBox("Nelze odstanit paletu s nenulovým obsahem", vbOKOnly + vbInformation)
         Else

@@ -1,0 +1,155 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Spustí program jednou pro celý běh testů tak, jak ho spouští uživatel (My.Application), ve vlastním
+''' vlákně UI, a dává testům přístup k jeho oknům, k oknům zpráv a k databázi náhradního SQL Serveru.
+''' </summary>
+Public Module Aplikace
+    Private _hlavni As Form
+
+    ''' <summary>Hlavní okno programu (Form1); při prvním použití program spustí.</summary>
+    Public ReadOnly Property Hlavni As Form
+        Get
+            If _hlavni Is Nothing Then Spust()
+            Return _hlavni
+        End Get
+    End Property
+
+    Private Sub Spust()
+        Dim vlakno As New Thread(Sub()
+                                     Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
+                                     Global.Sklad.My.MyApplication.Main(New String() {})
+                                 End Sub)
+        vlakno.SetApartmentState(ApartmentState.STA)
+        vlakno.IsBackground = True
+        vlakno.Start()
+        Dim konec As Date = Date.Now.AddSeconds(60)
+        While _hlavni Is Nothing AndAlso Date.Now < konec
+            Thread.Sleep(100)
+            Try
+                _hlavni = Application.OpenForms.Cast(Of Form)().ToArray().FirstOrDefault(Function(f) TypeOf f Is Global.Sklad.Form1)
+            Catch ex As InvalidOperationException
+                ' Vlákno UI právě otevírá okno; zkusí se znovu.
+            End Try
+        End While
+        If _hlavni Is Nothing Then Throw New TimeoutException("Program nezobrazil Form1.")
+        While Not NaUI(Function() Menu() IsNot Nothing AndAlso Menu().Visible)
+            If Date.Now > konec Then Throw New TimeoutException("Form1 neotevřel hlavní menu.")
+            Thread.Sleep(100)
+        End While
+    End Sub
+
+    ''' <summary>Provede funkci ve vlákně UI programu a vrátí její výsledek.</summary>
+    Public Function NaUI(Of T)(funkce As Func(Of T)) As T
+        Dim vysledek As IAsyncResult = Hlavni.BeginInvoke(funkce)
+        If Not vysledek.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("Vlákno UI neodpovídá.")
+        Return CType(Hlavni.EndInvoke(vysledek), T)
+    End Function
+
+    Public Sub NaUI(akce As Action)
+        NaUI(Function()
+                 akce()
+                 Return True
+             End Function)
+    End Sub
+
+    ''' <summary>Hlavní menu, MDI okno v Form1 (jen ve vlákně UI).</summary>
+    Public Function Menu() As Global.Sklad.frmHlavniMenu
+        Return _hlavni.MdiChildren.OfType(Of Global.Sklad.frmHlavniMenu)().FirstOrDefault()
+    End Function
+
+    ''' <summary>Klikne na tlačítko hlavního menu a vrátí obrazovku, kterou tím otevřel (jen ve vlákně UI).</summary>
+    Public Function Otevri(Of T As Form)(tlacitko As Func(Of Global.Sklad.frmHlavniMenu, Button)) As T
+        tlacitko(Menu()).PerformClick()
+        Application.DoEvents()
+        Return _hlavni.MdiChildren.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>
+    ''' Zavře všechny obrazovky kromě menu a vyprázdní tabulky materiálu a palet; číselníky zůstanou,
+    ''' jak je založilo schéma.
+    ''' </summary>
+    Public Sub Priprav()
+        NaUI(Sub()
+                 For Each okno In _hlavni.MdiChildren.Where(Function(f) Not TypeOf f Is Global.Sklad.frmHlavniMenu).ToArray()
+                     okno.Dispose()
+                 Next
+             End Sub)
+        Sql("DELETE FROM tblPalety")
+        Sql("DELETE FROM tblMaterial")
+    End Sub
+
+    ''' <summary>
+    ''' Provede akci ve vlákně UI a na každé okno zprávy, které při ní vyskočí, odpoví jako uživatel
+    ''' tlačítkem odpoved; vrátí texty těch zpráv.
+    ''' </summary>
+    Public Function SOdpovedi(odpoved As DialogResult, akce As Action) As List(Of String)
+        Return NaUI(Function()
+                        Dim texty As New List(Of String)
+                        Dim casovac As New System.Windows.Forms.Timer With {.Interval = 50}
+                        AddHandler casovac.Tick, Sub()
+                                                     For Each okno In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                         Dim text As FieldInfo = okno.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                         If text IsNot Nothing AndAlso okno.Visible AndAlso okno.DialogResult = DialogResult.None Then
+                                                             texty.Add(CStr(text.GetValue(okno)))
+                                                             okno.DialogResult = odpoved
+                                                         End If
+                                                     Next
+                                                 End Sub
+                        casovac.Start()
+                        Try
+                            akce()
+                        Finally
+                            casovac.Dispose()
+                        End Try
+                        Return texty
+                    End Function)
+    End Function
+
+    ''' <summary>Napíše do buňky mřížky text jako uživatel a opustí ji; vrátí, zda ji kontrola pustila (jen ve vlákně UI).</summary>
+    Public Function Zadej(mrizka As DataGridView, radek As Integer, sloupec As String, text As String) As Boolean
+        mrizka.Focus()
+        mrizka.CurrentCell = mrizka.Rows(radek).Cells(mrizka.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sloupec).Index)
+        mrizka.BeginEdit(True)
+        mrizka.EditingControl.Text = text
+        mrizka.NotifyCurrentCellDirty(True)
+        Return mrizka.EndEdit()
+    End Function
+
+    ''' <summary>Provede příkaz SQL přímo v databázi; hodnoty jdou jako parametry @p0, @p1, …</summary>
+    Public Sub Sql(prikaz As String, ParamArray hodnoty As Object())
+        Using spojeni As New SqlConnection(Global.Sklad.My.MySettings.Default.csData), cmd As New SqlCommand(prikaz, spojeni)
+            For i As Integer = 0 To hodnoty.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, If(hodnoty(i), DBNull.Value))
+            Next
+            spojeni.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Vrátí řádky dotazu z databáze jako texty "hodnota|hodnota|…".</summary>
+    Public Function Radky(dotaz As String, ParamArray hodnoty As Object()) As List(Of String)
+        Dim tabulka As New DataTable
+        Using adapter As New SqlDataAdapter(dotaz, Global.Sklad.My.MySettings.Default.csData)
+            For i As Integer = 0 To hodnoty.Length - 1
+                adapter.SelectCommand.Parameters.AddWithValue("@p" & i, hodnoty(i))
+            Next
+            adapter.Fill(tabulka)
+        End Using
+        Return tabulka.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(h) Convert.ToString(h, Globalization.CultureInfo.InvariantCulture)))).ToList()
+    End Function
+
+    ''' <summary>Založí materiál přímo v databázi.</summary>
+    Public Sub Material(id As Integer, nazev As String, jednotka As Integer, pojistne As Integer, doPalety As Integer)
+        Sql("INSERT INTO tblMaterial (ID_Materialu, Nazev_Mat, ID_Merna_Jed, Mnoz_Poj, Mnoz_Do_Pal, Koment, Datum) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)", id, nazev, jednotka, pojistne, doPalety, "", New Date(2026, 1, 5))
+    End Sub
+
+    ''' <summary>Založí paletu přímo v databázi; material Nothing je volná paleta.</summary>
+    Public Sub Paleta(id As Integer, adresa As String, stav As Integer, material As Integer?, mnozstvi As Integer)
+        Sql("INSERT INTO tblPalety (ID_Palety, ID_Typ_Palety, ID_Stav_Pa, Adr_Ulo, ID_Materialu, Mnoz_Pa, Koment) VALUES (@p0, 1, @p1, @p2, @p3, @p4, @p5)", id, stav, adresa, If(material.HasValue, CObj(material.Value), Nothing), mnozstvi, "")
+    End Sub
+End Module
