@@ -25,6 +25,7 @@ Public Class frmMaterial
         ' bind. The grid is bound only after filling: Mono's DataGridView starts a new row when the
         ' first rows reach the empty list it is bound to.
         Me.dgvMaterial.DataSource = Nothing
+        PripravMrizku(Me.dgvMaterial)
         Me.TblMerneJednotkyTableAdapter.Fill(Me.DsData.tblMerneJednotky)
         Me.TblMaterialTableAdapter.Fill(Me.DsData.tblMaterial)
         Me.dgvMaterial.DataSource = Me.TblMaterialBindingSource

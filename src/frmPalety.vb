@@ -5,6 +5,7 @@ Public Class frmPalety
         ' display text for each pallet value as its row appears. The grid is bound only after
         ' filling, as in frmMaterial.
         Me.dgvPalety.DataSource = Nothing
+        PripravMrizku(Me.dgvPalety)
         Me.TblMaterialTableAdapter.Fill(Me.DsData.tblMaterial)
         Me.TblStavyPaletTableAdapter.Fill(Me.DsData.tblStavyPalet)
         Me.TblTypyPaletTableAdapter.Fill(Me.DsData.tblTypyPalet)

@@ -21,6 +21,7 @@ Public Class frmPrehPal
     End Sub
 
     Private Sub frmPrehPal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        PripravMrizku(Me.dgvPalety)
         Me.TblMaterialTableAdapter.Fill(Me.DsData.tblMaterial)
         Me.TblStavyPaletTableAdapter.Fill(Me.DsData.tblStavyPalet)
         Me.TblTypyPaletTableAdapter.Fill(Me.DsData.tblTypyPalet)

@@ -7,6 +7,7 @@ Public Class frmVolnePalety
     Private Sub frmVolnePalety_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Lookup tables are filled before pallets so the Typ and Stav columns can show
         ' descriptions.
+        PripravMrizku(Me.TblPaletyDataGridView)
         Me.TblStavyPaletTableAdapter.Fill(Me.DsData.tblStavyPalet)
         Me.TblTypyPaletTableAdapter.Fill(Me.DsData.tblTypyPalet)
         Me.TblPaletyTableAdapter.Fill(Me.DsData.tblPalety)

@@ -115,7 +115,12 @@ Public Module Aplikace
         mrizka.Focus()
         mrizka.CurrentCell = mrizka.Rows(radek).Cells(mrizka.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sloupec).Index)
         mrizka.BeginEdit(True)
-        mrizka.EditingControl.Text = text
+        Dim seznam = TryCast(mrizka.EditingControl, ComboBox)
+        If seznam Is Nothing Then
+            mrizka.EditingControl.Text = text
+        Else
+            seznam.SelectedIndex = seznam.FindStringExact(text)
+        End If
         mrizka.NotifyCurrentCellDirty(True)
         Return mrizka.EndEdit()
     End Function
