@@ -69,7 +69,7 @@ Public Class frmPalety
                 '"Everything" != "Nothing"
                 e.Cancel = Not JeCokoliv(e, grid)
 
-            Case "ID_Stav_Palety".ToString
+            Case "ID_Stav_Pa".ToString
                 e.Cancel = Not JeCokoliv(e, grid)
 
             Case "ID_Palety", "Mnoz_Pa"

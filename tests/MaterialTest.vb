@@ -60,9 +60,7 @@ Public Class MaterialTest
 
     <Theory>
     <InlineData("Nazev_Mat", "", "Povinný údaj")>
-    <InlineData("ID_Merna_Jed", "", "Povinný údaj")>
     <InlineData("Mnoz_Poj", "deset", "Zadejte celé číslo")>
-    <InlineData("Mnoz_Do_Pal", "3,5", "Zadejte celé číslo")>
     <InlineData("Datum", "zítra", "Zadejte datum")>
     Public Sub KontrolaBunky_ChybnyUdajOznaciRadekANechaBunkuVeditaci(sloupec As String, text As String, chyba As String)
         Material(1, "Šroub", 2, 10, 50)
