@@ -9,6 +9,7 @@ Module Globals
     '''<summary>Funkce pro zobrazení childform v rámci MDI aplikace</summary>
     Public Sub ZobrazChildForm(frm As System.Windows.Forms.Form)
         ' MyFrmHlavni must be set and be an MDI container before the first call.
+        PripravFormular(frm)
         frm.MdiParent = MyFrmHlavni     'Incializaci MyFrmHlavni je potřeba dát do Form1 v OnFormShown()
         frm.Dock = DockStyle.Fill
         frm.Show()

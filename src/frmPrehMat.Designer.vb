@@ -261,8 +261,8 @@ Partial Class frmPrehMat
         '
         'TblPaletyBindingSource
         '
-        Me.TblPaletyBindingSource.DataMember = "FK_tblPalety_tblMaterial"
         Me.TblPaletyBindingSource.DataSource = Me.TblMaterialBindingSource
+        Me.TblPaletyBindingSource.DataMember = "FK_tblPalety_tblMaterial"
         '
         'TblMaterialBindingSource
         '

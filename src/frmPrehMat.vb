@@ -8,10 +8,13 @@ Public Class frmPrehMat
     Private Sub frmPrehMat_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Units and pallets are loaded before materials. Filling materials moves the position,
         ' which triggers the pallet total, and the unit combo needs its list to show the bound
-        ' value.
+        ' value. The pallet grid is bound after filling, when its list holds pallets: Mono's
+        ' DataGridView does not map its columns again when the list behind it changes.
+        Me.dgvPalety.DataSource = Nothing
         Me.TblMerneJednotkyTableAdapter.Fill(Me.DsData.tblMerneJednotky)
         Me.TblPaletyTableAdapter.Fill(DsData.tblPalety)
         Me.TblMaterialTableAdapter.Fill(DsData.tblMaterial)
+        Me.dgvPalety.DataSource = Me.TblPaletyBindingSource
         ' Setting Checked raises CheckedChanged, which applies the initial sort.
         Me.rbRaditCisloMat.Checked = True
         Me.tstbHledani.ImageIndex = 0
@@ -102,6 +105,9 @@ Public Class frmPrehMat
     End Sub
 
     Private Sub TblMaterialBindingSource_PositionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TblMaterialBindingSource.PositionChanged
+        ' Mono raises PositionChanged also when there is no current material: while the form is
+        ' built and, with position -1, while the materials load.
+        If Me.TblMaterialBindingSource.Position < 0 Then Exit Sub
         ' The total comes from the pallets loaded on this form, not from the database.
         Dim dalsiCriteria As String = "ID_Materialu = " & Me.TblMaterialBindingSource.Current("ID_Materialu")
         ' Compute returns DBNull when no rows match, so an empty match shows 0 instead. Pallets

@@ -43,9 +43,9 @@ Public Class frmPrehPal
     End Sub
 
     Private Sub TblPaletyBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles TblPaletyBindingSource.PositionChanged
-        ' Current is Nothing when the grid is empty. A free pallet has no material to total or
-        ' change, but it can be reserved.
-        If TblPaletyBindingSource.Current Is Nothing OrElse IsDBNull(TblPaletyBindingSource.Current("ID_Materialu")) Then
+        ' Position is -1 when the grid is empty (and, under Mono, while the pallets load). A free
+        ' pallet has no material to total or change, but it can be reserved.
+        If TblPaletyBindingSource.Position < 0 OrElse IsDBNull(TblPaletyBindingSource.Current("ID_Materialu")) Then
             'paleta je volná
             TblMaterialBindingSource.Filter = "ID_Materialu IS NULL "
             tbMnozCelk.Text = ""

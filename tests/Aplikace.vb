@@ -125,6 +125,18 @@ Public Module Aplikace
         Return mrizka.EndEdit()
     End Function
 
+    ''' <summary>Klikne do pole a napíše do něj text; pole projde kontrolou, až ho uživatel opustí.</summary>
+    Public Sub Napis(pole As Control, text As String)
+        pole.Focus()
+        pole.Text = text
+    End Sub
+
+    ''' <summary>Klikne na tlačítko: to dostane fokus (pole, které ho mělo, projde kontrolou) a provede se.</summary>
+    Public Sub Klikni(tlacitko As Button)
+        tlacitko.Focus()
+        tlacitko.PerformClick()
+    End Sub
+
     ''' <summary>Provede příkaz SQL přímo v databázi; hodnoty jdou jako parametry @p0, @p1, …</summary>
     Public Sub Sql(prikaz As String, ParamArray hodnoty As Object())
         Using spojeni As New SqlConnection(Global.Sklad.My.MySettings.Default.csData), cmd As New SqlCommand(prikaz, spojeni)

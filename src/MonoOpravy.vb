@@ -1,0 +1,100 @@
+''' <summary>
+''' Úpravy, se kterými Windows Forms pod Mono dělá totéž co ve Windows: formuláře a jejich vázaná
+''' pole (PripravFormular) a buňky mřížek (PripravMrizku).
+''' </summary>
+Module MonoOpravy
+
+    ''' <summary>
+    ''' Pod Mono by formulář v MDI sdílel BindingContext okna Form1 (pole formulářů otevřených po
+    ''' prvním by zůstala prázdná) a vázané pole by při kontrole zrušilo zamítnutí (e.Cancel) kontrolou
+    ''' formuláře a zapsalo hodnotu do řádku mimo úpravu, takže by Vrátit nemělo co vrátit. Pole proto
+    ''' zapíše hodnotu až po úspěšné kontrole, v úpravě řádku, jako ve Windows. Mimo Mono a u formuláře,
+    ''' který už byl zobrazen, nedělá nic.
+    ''' </summary>
+    Public Sub PripravFormular(formular As Form)
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse formular.Created Then Exit Sub
+        formular.BindingContext = New BindingContext()
+        PripravVazby(formular, New HashSet(Of BindingSource))
+    End Sub
+
+    Private Sub PripravVazby(ovladac As Control, seznamy As HashSet(Of BindingSource))
+        For Each vazba As Binding In ovladac.DataBindings
+            vazba.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            If TypeOf vazba.DataSource Is BindingSource AndAlso seznamy.Add(vazba.DataSource) Then PrejdiNaNovyRadek(vazba.DataSource)
+        Next
+        If ovladac.DataBindings.Count > 0 Then AddHandler ovladac.Validated, AddressOf ZapisVazby
+        For Each dite As Control In ovladac.Controls
+            PripravVazby(dite, seznamy)
+        Next
+    End Sub
+
+    ''' <summary>Po AddNew přejde na nový řádek, jako ve Windows; Mono nechá pozici na původním.</summary>
+    Private Sub PrejdiNaNovyRadek(seznam As BindingSource)
+        Dim pridava As Boolean = False
+        AddHandler seznam.AddingNew, Sub() pridava = True
+        AddHandler seznam.ListChanged, Sub(sender, e)
+                                            If pridava AndAlso e.ListChangedType = ComponentModel.ListChangedType.ItemAdded Then
+                                                pridava = False
+                                                seznam.Position = e.NewIndex
+                                            End If
+                                        End Sub
+    End Sub
+
+    Private Sub ZapisVazby(sender As Object, e As EventArgs)
+        For Each vazba As Binding In DirectCast(sender, Control).DataBindings
+            Dim radek = TryCast(vazba.BindingManagerBase.Current, ComponentModel.IEditableObject)
+            If radek IsNot Nothing Then radek.BeginEdit()
+            vazba.WriteValue()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Dá sloupcům mřížky buňky, jaké má ve Windows: comboboxová ukazuje popis (DisplayMember) a ukládá
+    ''' klíč (ValueMember), textová pustí text, který nejde převést na typ sloupce, ke kontrole
+    ''' v CellValidating (Mono ho jinak hlásí jen jako DataError). Volá se dřív, než mřížka dostane řádky.
+    ''' </summary>
+    Public Sub PripravMrizku(mrizka As DataGridView)
+        For Each sloupec As DataGridViewColumn In mrizka.Columns
+            Dim combo = TryCast(sloupec.CellTemplate, DataGridViewComboBoxCell)
+            If combo IsNot Nothing Then
+                sloupec.CellTemplate = New ComboBunka With {.DataSource = combo.DataSource, .DisplayMember = combo.DisplayMember, .ValueMember = combo.ValueMember,
+                                                           .DisplayStyle = combo.DisplayStyle, .DisplayStyleForCurrentCellOnly = combo.DisplayStyleForCurrentCellOnly}
+            ElseIf TypeOf sloupec.CellTemplate Is DataGridViewTextBoxCell Then
+                sloupec.CellTemplate = New TextBunka
+            End If
+        Next
+    End Sub
+
+    Private Class ComboBunka
+        Inherits DataGridViewComboBoxCell
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As ComponentModel.TypeConverter, formattedValueTypeConverter As ComponentModel.TypeConverter, context As DataGridViewDataErrorContexts) As Object
+            Dim i As Integer = Najdi(ValueMember, value)
+            If i > -1 Then Return CType(DataSource, BindingSource)(i)(DisplayMember)
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As ComponentModel.TypeConverter, valueTypeConverter As ComponentModel.TypeConverter) As Object
+            Dim i As Integer = Najdi(DisplayMember, formattedValue)
+            If i > -1 Then Return CType(DataSource, BindingSource)(i)(ValueMember)
+            Return formattedValue
+        End Function
+
+        Private Function Najdi(clen As String, hodnota As Object) As Integer
+            If hodnota Is Nothing OrElse IsDBNull(hodnota) OrElse TypeOf hodnota Is String AndAlso hodnota = "" Then Return -1
+            Return CType(DataSource, BindingSource).Find(clen, hodnota)
+        End Function
+    End Class
+
+    Private Class TextBunka
+        Inherits DataGridViewTextBoxCell
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As ComponentModel.TypeConverter, valueTypeConverter As ComponentModel.TypeConverter) As Object
+            Try
+                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            Catch ex As Exception
+                Return formattedValue
+            End Try
+        End Function
+    End Class
+End Module
