@@ -21,11 +21,21 @@ Module MonoOpravy
         For Each vazba As Binding In ovladac.DataBindings
             vazba.DataSourceUpdateMode = DataSourceUpdateMode.Never
             If TypeOf vazba.DataSource Is BindingSource AndAlso seznamy.Add(vazba.DataSource) Then PrejdiNaNovyRadek(vazba.DataSource)
+            VyprazdniBezRadku(vazba)
         Next
         If ovladac.DataBindings.Count > 0 Then AddHandler ovladac.Validated, AddressOf ZapisVazby
         For Each dite As Control In ovladac.Controls
             PripravVazby(dite, seznamy)
         Next
+    End Sub
+
+    ''' <summary>Vyprázdní textové pole, když jeho seznam nemá žádný řádek; Mono v něm nechá poslední hodnotu.</summary>
+    Private Sub VyprazdniBezRadku(vazba As Binding)
+        Dim seznam = TryCast(vazba.DataSource, BindingSource)
+        If seznam Is Nothing OrElse vazba.PropertyName <> "Text" Then Exit Sub
+        AddHandler seznam.ListChanged, Sub()
+                                           If seznam.Count = 0 Then vazba.Control.Text = ""
+                                       End Sub
     End Sub
 
     ''' <summary>Po AddNew přejde na nový řádek, jako ve Windows; Mono nechá pozici na původním.</summary>

@@ -16,17 +16,20 @@ Public Class StartTest
     ''' </summary>
     <Fact>
     Public Sub Konec_UkonciProgram()
-        Dim predtim As List(Of String) = OknaKonec()
+        Dim predtim As List(Of String) = Okna("^KONEC$"), oknaPredtim As List(Of String) = Okna("^Sklad.mat")
         Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sklad.exe") & """") With {.UseShellExecute = False}
         Using program As Process = Process.Start(start)
             Dim tlacitko As String = Nothing
             Dim konec As Date = Date.Now.AddSeconds(60)
             While tlacitko Is Nothing AndAlso Date.Now < konec AndAlso Not program.HasExited
                 Threading.Thread.Sleep(200)
-                tlacitko = OknaKonec().Except(predtim).FirstOrDefault()
+                tlacitko = Okna("^KONEC$").Except(predtim).FirstOrDefault()
             End While
             Assert.NotNull(tlacitko)
-            Process.Start("xdotool", "mousemove --window " & tlacitko & " 10 10 click 1").WaitForExit()
+            ' Okno programu musí být nahoře, nad okny programu, ve kterém běží testy.
+            Threading.Thread.Sleep(1000)
+            Xdotool("windowraise " & Okna("^Sklad.mat").Except(oknaPredtim).First())
+            Xdotool("mousemove --window " & tlacitko & " 10 10 click 1")
             Dim skoncil As Boolean = program.WaitForExit(30000)
             If Not skoncil Then program.Kill()
             Assert.True(skoncil)
@@ -34,12 +37,15 @@ Public Class StartTest
         End Using
     End Sub
 
-    Private Shared Function OknaKonec() As List(Of String)
-        Dim hledani As New ProcessStartInfo("xdotool", "search --name ^KONEC$") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using xdotool As Process = Process.Start(hledani)
-            Dim vystup As String = xdotool.StandardOutput.ReadToEnd()
-            xdotool.WaitForExit()
-            Return vystup.Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).ToList()
+    Private Shared Function Okna(nazev As String) As List(Of String)
+        Return Xdotool("search --onlyvisible --name " & nazev).Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).ToList()
+    End Function
+
+    Private Shared Function Xdotool(argumenty As String) As String
+        Using proces As Process = Process.Start(New ProcessStartInfo("xdotool", argumenty) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim vystup As String = proces.StandardOutput.ReadToEnd()
+            proces.WaitForExit()
+            Return vystup
         End Using
     End Function
 End Class
