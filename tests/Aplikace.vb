@@ -137,6 +137,12 @@ Public Module Aplikace
         tlacitko.PerformClick()
     End Sub
 
+    ''' <summary>Napíše text do pole hledání v nabídce a stiskne Enter (jen ve vlákně UI).</summary>
+    Public Sub HledejEnter(pole As ToolStripTextBox, text As String)
+        pole.Text = text
+        GetType(ToolStripControlHost).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pole, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
     ''' <summary>Provede příkaz SQL přímo v databázi; hodnoty jdou jako parametry @p0, @p1, …</summary>
     Public Sub Sql(prikaz As String, ParamArray hodnoty As Object())
         Using spojeni As New SqlConnection(Global.Sklad.My.MySettings.Default.csData), cmd As New SqlCommand(prikaz, spojeni)

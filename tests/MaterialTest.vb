@@ -72,33 +72,20 @@ Public Class MaterialTest
         Assert.Equal("False|" & chyba & "|True|" & sloupec, vysledek)
     End Sub
 
-    <Fact>
-    Public Sub Zavrit_SeZmenamiAOdpovediAno_UlozizmenyAZavre()
+    <Theory>
+    <InlineData(DialogResult.Yes, "Vrut")>
+    <InlineData(DialogResult.No, "Šroub")>
+    Public Sub Zavrit_SeZmenami_ZeptaSeUloziNeboZahodiAZavre(odpoved As DialogResult, ulozenyNazev As String)
         Material(1, "Šroub", 2, 10, 50)
         Material(2, "Hřebík", 1, 5, 100)
-        Dim otazky = SOdpovedi(DialogResult.Yes, Sub()
-                                                     Dim f = Obrazovka()
-                                                     Zadej(f.dgvMaterial, 0, "Nazev_Mat", "Vrut")
-                                                     f.dgvMaterial.CurrentCell = f.dgvMaterial.Rows(1).Cells(0)
-                                                     f.btnZavrit.PerformClick()
-                                                 End Sub)
+        Dim otazky = SOdpovedi(odpoved, Sub()
+                                            Dim f = Obrazovka()
+                                            Zadej(f.dgvMaterial, 0, "Nazev_Mat", "Vrut")
+                                            f.dgvMaterial.CurrentCell = f.dgvMaterial.Rows(1).Cells(0)
+                                            f.btnZavrit.PerformClick()
+                                        End Sub)
         Assert.Equal({"Chcete před zavřením uložit změny v datech?"}, otazky)
-        Assert.Equal({"Vrut", "Hřebík"}, Radky("SELECT Nazev_Mat FROM tblMaterial ORDER BY ID_Materialu"))
-        Assert.True(NaUI(Function() Hlavni.MdiChildren.Length = 1 AndAlso Menu().Visible))
-    End Sub
-
-    <Fact>
-    Public Sub Zavrit_SeZmenamiAOdpovediNe_ZahodiZmenyAZavre()
-        Material(1, "Šroub", 2, 10, 50)
-        Material(2, "Hřebík", 1, 5, 100)
-        Dim otazky = SOdpovedi(DialogResult.No, Sub()
-                                                    Dim f = Obrazovka()
-                                                    Zadej(f.dgvMaterial, 0, "Nazev_Mat", "Vrut")
-                                                    f.dgvMaterial.CurrentCell = f.dgvMaterial.Rows(1).Cells(0)
-                                                    f.btnZavrit.PerformClick()
-                                                End Sub)
-        Assert.Equal(1, otazky.Count)
-        Assert.Equal({"Šroub", "Hřebík"}, Radky("SELECT Nazev_Mat FROM tblMaterial ORDER BY ID_Materialu"))
+        Assert.Equal({ulozenyNazev, "Hřebík"}, Radky("SELECT Nazev_Mat FROM tblMaterial ORDER BY ID_Materialu"))
         Assert.True(NaUI(Function() Hlavni.MdiChildren.Length = 1 AndAlso Menu().Visible))
     End Sub
 

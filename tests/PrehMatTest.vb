@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Aplikační formuláře → Materiál (frmPrehMat), přehled materiálu s detailem.</summary>
 Public Class PrehMatTest
 
@@ -64,14 +62,14 @@ Public Class PrehMatTest
                                           Dim f = Obrazovka()
                                           f.btnHledej.PerformClick()
                                           Dim navrhy As String = String.Join(",", f.tstbHledani.AutoCompleteCustomSource.Cast(Of String)())
-                                          Enter(f.tstbHledani, "3")
+                                          HledejEnter(f.tstbHledani, "3")
                                           Dim nalezeno As String = f.tbNazevMat.Text
                                           f.rbRaditNazevMat.Checked = True
                                           f.btnHledej.PerformClick()
-                                          Enter(f.tstbHledani, "Šroub")
+                                          HledejEnter(f.tstbHledani, "Šroub")
                                           nalezeno &= "," & f.tbNazevMat.Text
                                           f.btnHledej.PerformClick()
-                                          Enter(f.tstbHledani, "Kladivo")
+                                          HledejEnter(f.tstbHledani, "Kladivo")
                                           Return navrhy & ";" & nalezeno & "," & f.tbNazevMat.Text
                                       End Function)
         Assert.Equal("2,1,3;Hřebík,Šroub,Šroub", vysledek)
@@ -169,10 +167,4 @@ Public Class PrehMatTest
         Assert.NotEqual(editace, prohlizeni)
         Return editace
     End Function
-
-    ''' <summary>Napíše text do pole hledání a stiskne Enter.</summary>
-    Private Shared Sub Enter(pole As ToolStripTextBox, text As String)
-        pole.Text = text
-        GetType(ToolStripControlHost).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pole, {New KeyEventArgs(Keys.Enter)})
-    End Sub
 End Class

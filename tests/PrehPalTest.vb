@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Aplikační formuláře → Palety (frmPrehPal) a Volné palety (frmVolnePalety).</summary>
 Public Class PrehPalTest
 
@@ -128,6 +126,21 @@ Public Class PrehPalTest
     End Sub
 
     <Fact>
+    Public Sub Ulozit_PaletuMezitimZmenenouVDatabazi_OznamiChybuAZmenuNezapise()
+        Dim zpravy = SOdpovedi(DialogResult.OK, Sub()
+                                                    Dim f = Obrazovka()
+                                                    NaPaletu(f, 2)
+                                                    Sql("UPDATE tblPalety SET Mnoz_Pa = 9 WHERE ID_Palety = 2")
+                                                    f.btnZmenit.PerformClick()
+                                                    Napis(f.tbAdrUlo, "E-05")
+                                                    Klikni(f.btnUlozit)
+                                                End Sub)
+        Assert.Single(zpravy)
+        Assert.StartsWith("Paletu se nepodařilo uložit do databáze." & vbNewLine & "System.Data.DBConcurrencyException", zpravy(0))
+        Assert.Equal("2|1|2|A-02|1|9", Palety()(1))
+    End Sub
+
+    <Fact>
     Public Sub Rezervace_VolnePaleteZapiseVybranyMaterialAUkazeHo()
         Dim vysledek As String = NaUI(Function()
                                           Dim f = Obrazovka()
@@ -203,8 +216,7 @@ Public Class PrehPalTest
                                           Dim f = Obrazovka()
                                           f.btnHledej.PerformClick()
                                           Dim navrhy As String = String.Join(",", f.tstbHledani.AutoCompleteCustomSource.Cast(Of String)())
-                                          f.tstbHledani.Text = "B-01"
-                                          GetType(ToolStripControlHost).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.tstbHledani, {New KeyEventArgs(Keys.Enter)})
+                                          HledejEnter(f.tstbHledani, "B-01")
                                           Return navrhy & ";" & f.tbIDPalety.Text
                                       End Function)
         Assert.Equal("A-01,A-02,B-01,C-01;3", vysledek)
