@@ -62,6 +62,11 @@ Public Module Aplikace
         Return _hlavni.MdiChildren.OfType(Of Global.Sklad.frmHlavniMenu)().FirstOrDefault()
     End Function
 
+    ''' <summary>Zda je v Form1 otevřené jen hlavní menu a je vidět (jen ve vlákně UI).</summary>
+    Public Function JenMenu() As Boolean
+        Return _hlavni.MdiChildren.Length = 1 AndAlso Menu().Visible
+    End Function
+
     ''' <summary>Klikne na tlačítko hlavního menu a vrátí obrazovku, kterou tím otevřel (jen ve vlákně UI).</summary>
     Public Function Otevri(Of T As Form)(tlacitko As Func(Of Global.Sklad.frmHlavniMenu, Button)) As T
         tlacitko(Menu()).PerformClick()
@@ -142,6 +147,15 @@ Public Module Aplikace
         pole.Text = text
         GetType(ToolStripControlHost).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pole, {New KeyEventArgs(Keys.Enter)})
     End Sub
+
+    ''' <summary>
+    ''' Napíše do buňky mřížky text a vrátí, co kontrola buňky udělala: zda buňku pustila, chybu řádku,
+    ''' zda buňka zůstala v editaci a sloupec, ve kterém zůstal fokus (jen ve vlákně UI).
+    ''' </summary>
+    Public Function KontrolaBunky(mrizka As DataGridView, sloupec As String, text As String) As String
+        Dim pustila As Boolean = Zadej(mrizka, 0, sloupec, text)
+        Return pustila & "|" & mrizka.Rows(0).ErrorText & "|" & mrizka.IsCurrentCellInEditMode & "|" & mrizka.CurrentCell.OwningColumn.DataPropertyName
+    End Function
 
     ''' <summary>Provede příkaz SQL přímo v databázi; hodnoty jdou jako parametry @p0, @p1, …</summary>
     Public Sub Sql(prikaz As String, ParamArray hodnoty As Object())

@@ -64,12 +64,7 @@ Public Class MaterialTest
     <InlineData("Datum", "zítra", "Zadejte datum")>
     Public Sub KontrolaBunky_ChybnyUdajOznaciRadekANechaBunkuVeditaci(sloupec As String, text As String, chyba As String)
         Material(1, "Šroub", 2, 10, 50)
-        Dim vysledek As String = NaUI(Function()
-                                          Dim f = Obrazovka()
-                                          Dim pustila As Boolean = Zadej(f.dgvMaterial, 0, sloupec, text)
-                                          Return pustila & "|" & f.dgvMaterial.Rows(0).ErrorText & "|" & f.dgvMaterial.IsCurrentCellInEditMode & "|" & f.dgvMaterial.CurrentCell.OwningColumn.DataPropertyName
-                                      End Function)
-        Assert.Equal("False|" & chyba & "|True|" & sloupec, vysledek)
+        Assert.Equal("False|" & chyba & "|True|" & sloupec, NaUI(Function() KontrolaBunky(Obrazovka().dgvMaterial, sloupec, text)))
     End Sub
 
     <Theory>
@@ -86,7 +81,7 @@ Public Class MaterialTest
                                         End Sub)
         Assert.Equal({"Chcete před zavřením uložit změny v datech?"}, otazky)
         Assert.Equal({ulozenyNazev, "Hřebík"}, Radky("SELECT Nazev_Mat FROM tblMaterial ORDER BY ID_Materialu"))
-        Assert.True(NaUI(Function() Hlavni.MdiChildren.Length = 1 AndAlso Menu().Visible))
+        Assert.True(NaUI(AddressOf JenMenu))
     End Sub
 
     <Fact>
@@ -94,6 +89,6 @@ Public Class MaterialTest
         Material(1, "Šroub", 2, 10, 50)
         Dim otazky = SOdpovedi(DialogResult.Yes, Sub() Obrazovka().btnZavrit.PerformClick())
         Assert.Empty(otazky)
-        Assert.True(NaUI(Function() Hlavni.MdiChildren.Length = 1))
+        Assert.True(NaUI(AddressOf JenMenu))
     End Sub
 End Class

@@ -62,12 +62,7 @@ Public Class PaletyTest
     <InlineData("Mnoz_Pa", "12 ks", "Zadejte celé číslo")>
     Public Sub KontrolaBunky_ChybnyUdajOznaciRadekANechaBunkuVeditaci(sloupec As String, text As String, chyba As String)
         Paleta(3, "A-01", 1, 1, 20)
-        Dim vysledek As String = NaUI(Function()
-                                          Dim f = Obrazovka()
-                                          Dim pustila As Boolean = Zadej(f.dgvPalety, 0, sloupec, text)
-                                          Return pustila & "|" & f.dgvPalety.Rows(0).ErrorText & "|" & f.dgvPalety.IsCurrentCellInEditMode & "|" & f.dgvPalety.CurrentCell.OwningColumn.DataPropertyName
-                                      End Function)
-        Assert.Equal("False|" & chyba & "|True|" & sloupec, vysledek)
+        Assert.Equal("False|" & chyba & "|True|" & sloupec, NaUI(Function() KontrolaBunky(Obrazovka().dgvPalety, sloupec, text)))
     End Sub
 
     <Theory>
@@ -84,6 +79,6 @@ Public Class PaletyTest
                                         End Sub)
         Assert.Equal({"Chcete před zavřením uložit změny v datech?"}, otazky)
         Assert.Equal({ulozenaAdresa}, Radky("SELECT Adr_Ulo FROM tblPalety WHERE ID_Palety = 3"))
-        Assert.True(NaUI(Function() Hlavni.MdiChildren.Length = 1 AndAlso Menu().Visible))
+        Assert.True(NaUI(AddressOf JenMenu))
     End Sub
 End Class

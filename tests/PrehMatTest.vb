@@ -155,10 +155,8 @@ Public Class PrehMatTest
 
     <Fact>
     Public Sub Zavrit_ZavreObrazovkuAUkazeMenu()
-        Assert.True(NaUI(Function()
-                             Obrazovka().btnZavrit.PerformClick()
-                             Return Hlavni.MdiChildren.Length = 1 AndAlso Menu().Visible
-                         End Function))
+        NaUI(Sub() Obrazovka().btnZavrit.PerformClick())
+        Assert.True(NaUI(AddressOf JenMenu))
     End Sub
 
     Private Shared Function RezimEditace(f As Global.Sklad.frmPrehMat) As Boolean

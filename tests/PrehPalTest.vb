@@ -245,10 +245,8 @@ Public Class PrehPalTest
 
     <Fact>
     Public Sub Zavrit_ZavreObrazovkuAUkazeMenu()
-        Assert.True(NaUI(Function()
-                             Obrazovka().btnZavrit.PerformClick()
-                             Return Hlavni.MdiChildren.Length = 1 AndAlso Menu().Visible
-                         End Function))
+        NaUI(Sub() Obrazovka().btnZavrit.PerformClick())
+        Assert.True(NaUI(AddressOf JenMenu))
     End Sub
 
     ''' <summary>Pole panelu palety, která lze upravovat.</summary>
