@@ -20,7 +20,10 @@ Module MonoOpravy
     Private Sub PripravVazby(ovladac As Control, seznamy As HashSet(Of BindingSource))
         For Each vazba As Binding In ovladac.DataBindings
             vazba.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            If TypeOf vazba.DataSource Is BindingSource AndAlso seznamy.Add(vazba.DataSource) Then PrejdiNaNovyRadek(vazba.DataSource)
+            If TypeOf vazba.DataSource Is BindingSource AndAlso seznamy.Add(vazba.DataSource) Then
+                PrejdiNaNovyRadek(vazba.DataSource)
+                OhlasPosunPoSmazani(vazba.DataSource)
+            End If
             VyprazdniBezRadku(vazba)
         Next
         If ovladac.DataBindings.Count > 0 Then AddHandler ovladac.Validated, AddressOf ZapisVazby
@@ -50,6 +53,20 @@ Module MonoOpravy
                                         End Sub
     End Sub
 
+    ''' <summary>
+    ''' Když smazání řádku (RemoveCurrent, CancelEdit nového řádku) posune pozici, ohlásí PositionChanged
+    ''' jako ve Windows; Mono pozici posune bez něj.
+    ''' </summary>
+    Private Sub OhlasPosunPoSmazani(seznam As BindingSource)
+        Dim pozice As Integer = seznam.Position
+        AddHandler seznam.PositionChanged, Sub() pozice = seznam.Position
+        AddHandler seznam.ListChanged, Sub(sender, e)
+                                            If e.ListChangedType = ComponentModel.ListChangedType.ItemDeleted AndAlso seznam.Position <> pozice Then
+                                                GetType(BindingSource).GetMethod("OnPositionChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(seznam, {EventArgs.Empty})
+                                            End If
+                                        End Sub
+    End Sub
+
     Private Sub ZapisVazby(sender As Object, e As EventArgs)
         For Each vazba As Binding In DirectCast(sender, Control).DataBindings
             Dim radek = TryCast(vazba.BindingManagerBase.Current, ComponentModel.IEditableObject)
@@ -61,9 +78,17 @@ Module MonoOpravy
     ''' <summary>
     ''' Dá sloupcům mřížky buňky, jaké má ve Windows: comboboxová ukazuje popis (DisplayMember) a ukládá
     ''' klíč (ValueMember), textová pustí text, který nejde převést na typ sloupce, ke kontrole
-    ''' v CellValidating (Mono ho jinak hlásí jen jako DataError). Volá se dřív, než mřížka dostane řádky.
+    ''' v CellValidating (Mono ho jinak hlásí jen jako DataError). Řádek, kterému kreslení (RowPostPaint)
+    ''' změní barvu, znovu překreslí, jako to dělají Windows. Volá se dřív, než mřížka dostane řádky;
+    ''' mimo Mono nedělá nic.
     ''' </summary>
     Public Sub PripravMrizku(mrizka As DataGridView)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        Dim barva As Color
+        AddHandler mrizka.RowPrePaint, Sub(sender, e) barva = mrizka.Rows(e.RowIndex).DefaultCellStyle.BackColor
+        AddHandler mrizka.RowPostPaint, Sub(sender, e)
+                                            If mrizka.Rows(e.RowIndex).DefaultCellStyle.BackColor <> barva Then mrizka.InvalidateRow(e.RowIndex)
+                                        End Sub
         For Each sloupec As DataGridViewColumn In mrizka.Columns
             Dim combo = TryCast(sloupec.CellTemplate, DataGridViewComboBoxCell)
             If combo IsNot Nothing Then

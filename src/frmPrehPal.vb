@@ -72,13 +72,10 @@ Public Class frmPrehPal
                 ErrorProvider.SetError(tbMnozCelk, "")
             End If
 
-            ' The state label and buttons are refreshed only for occupied pallets. On a free
-            ' pallet they keep the values from the previous pallet.
-            refreshZaskVyskl()
-
             btnRezervace.Enabled = False
             btnZmenaObsahu.Enabled = True
         End If
+        If TblPaletyBindingSource.Position >= 0 Then refreshZaskVyskl()
     End Sub
 
     ''' <summary>

@@ -110,15 +110,16 @@ Public Class PrehMatTest
     End Sub
 
     <Fact>
-    Public Sub Vratit_ZahodiNovyMaterial()
-        Dim pocet As String = NaUI(Function()
-                                       Dim f = Obrazovka()
-                                       f.btnVlozit.PerformClick()
-                                       Napis(f.tbNazevMat, "Podložka")
-                                       Klikni(f.Button1)
-                                       Return f.TblMaterialBindingSource.Count & ":" & RezimEditace(f)
-                                   End Function)
-        Assert.Equal("3:False", pocet)
+    Public Sub Vratit_ZahodiNovyMaterialAPanelUkazeCelkoveMnozstviPoslednihoMaterialu()
+        Paleta(7, "A-03", 1, 3, 8)
+        Dim vysledek As String = NaUI(Function()
+                                          Dim f = Obrazovka()
+                                          f.btnVlozit.PerformClick()
+                                          Napis(f.tbNazevMat, "Podložka")
+                                          Klikni(f.Button1)
+                                          Return f.TblMaterialBindingSource.Count & ":" & RezimEditace(f) & ":" & f.tbNazevMat.Text & ":" & f.tbCelkoveMnozstvi.Text
+                                      End Function)
+        Assert.Equal("3:False:Hřebík:8", vysledek)
     End Sub
 
     <Theory>
@@ -147,10 +148,18 @@ Public Class PrehMatTest
     End Sub
 
     <Fact>
-    Public Sub Odstranit_MaterialBezPaletSmazeZDatabaze()
-        Dim zpravy = SOdpovedi(DialogResult.OK, Sub() Obrazovka().btnOdstranit.PerformClick())
+    Public Sub Odstranit_PosledniMaterialBezPaletSmazeZDatabazeAPanelUkazePredchozi()
+        Paleta(5, "A-01", 1, 2, 20)
+        Dim panel As String = Nothing
+        Dim zpravy = SOdpovedi(DialogResult.OK, Sub()
+                                                    Dim f = Obrazovka()
+                                                    f.btnPosledni.PerformClick()
+                                                    f.btnOdstranit.PerformClick()
+                                                    panel = f.tbNazevMat.Text & ":" & f.tbCelkoveMnozstvi.Text
+                                                End Sub)
         Assert.Empty(zpravy)
-        Assert.Equal({"2", "3"}, Radky("SELECT ID_Materialu FROM tblMaterial ORDER BY ID_Materialu"))
+        Assert.Equal("Šroub:20", panel)
+        Assert.Equal({"1", "2"}, Radky("SELECT ID_Materialu FROM tblMaterial ORDER BY ID_Materialu"))
     End Sub
 
     <Fact>

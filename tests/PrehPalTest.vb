@@ -25,18 +25,31 @@ Public Class PrehPalTest
     End Function
 
     <Fact>
-    Public Sub Prehled_BarviRadkyPodleStavuAPrvniPosledniPresouvaji()
+    Public Sub Prehled_BarviRadkyPodleStavuHnedPoOtevreniAPrvniPosledniPresouvaji()
         Dim vysledek As String = NaUI(Function()
                                           Dim f = Obrazovka()
-                                          f.dgvPalety.Refresh()
-                                          Dim barvy As String = String.Join(",", f.dgvPalety.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.DefaultCellStyle.BackColor.Name))
+                                          For i As Integer = 1 To 10
+                                              Application.DoEvents()
+                                              Threading.Thread.Sleep(30)
+                                          Next
+                                          Dim barvy As String = String.Join(",", f.dgvPalety.Rows.Cast(Of DataGridViewRow)().Select(Function(r) BarvaNaObrazovce(f.dgvPalety, r.Index)))
                                           f.btnPosledni.PerformClick()
                                           Dim posledni As String = f.tbIDPalety.Text
                                           f.btnPrvni.PerformClick()
                                           Return barvy & ";" & posledni & f.tbIDPalety.Text
                                       End Function)
-        Assert.Equal("LightGoldenrodYellow,LightSkyBlue,LightGreen,LightSkyBlue;41", vysledek)
+        Assert.Equal("208 208 175,135 206 250,144 238 144,135 206 250;41", vysledek)
     End Sub
+
+    ''' <summary>Barva, kterou je řádek mřížky opravdu vykreslen na obrazovce (vybraný řádek o 5/6 tmavší).</summary>
+    Private Shared Function BarvaNaObrazovce(mrizka As DataGridView, radek As Integer) As String
+        Dim bunka As Rectangle = mrizka.GetCellDisplayRectangle(3, radek, False)
+        Using obraz As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(obraz)
+            g.CopyFromScreen(mrizka.PointToScreen(New Point(bunka.Right - 3, bunka.Top + 3)), Point.Empty, New Size(1, 1))
+            Dim barva As Color = obraz.GetPixel(0, 0)
+            Return barva.R & " " & barva.G & " " & barva.B
+        End Using
+    End Function
 
     <Fact>
     Public Sub ObsazenaPaleta_UkazeMaterialCelkoveMnozstviStavATlacitkaPodleStavu()
@@ -57,13 +70,14 @@ Public Class PrehPalTest
     End Sub
 
     <Fact>
-    Public Sub VolnaPaleta_PrazdnyPanelMaterialuRezervaceAnoZmenaObsahuNe()
+    Public Sub VolnaPaleta_PrazdnyPanelMaterialuVlastniStavRezervaceAnoZmenaObsahuNe()
         Dim vysledek As String = NaUI(Function()
                                           Dim f = Obrazovka()
                                           NaPaletu(f, 4)
-                                          Return f.tbNazevMat.Text & "|" & f.tbMnozCelk.Text & "|" & f.btnRezervace.Enabled & "|" & f.btnZmenaObsahu.Enabled
+                                          Return f.tbNazevMat.Text & "|" & f.tbMnozCelk.Text & "|" & f.btnRezervace.Enabled & "|" & f.btnZmenaObsahu.Enabled & "|" &
+                                                 f.lblStav.Text & "|" & f.btnZaskladnit.Enabled & "|" & f.btnVyskladnit.Enabled
                                       End Function)
-        Assert.Equal("||True|False", vysledek)
+        Assert.Equal("||True|False|Stav: Vyskladněná|True|False", vysledek)
     End Sub
 
     <Fact>
