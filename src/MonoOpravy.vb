@@ -20,16 +20,37 @@ Module MonoOpravy
     Private Sub PripravVazby(ovladac As Control, seznamy As HashSet(Of BindingSource))
         For Each vazba As Binding In ovladac.DataBindings
             vazba.DataSourceUpdateMode = DataSourceUpdateMode.Never
-            If TypeOf vazba.DataSource Is BindingSource AndAlso seznamy.Add(vazba.DataSource) Then
-                PrejdiNaNovyRadek(vazba.DataSource)
-                OhlasPosunPoSmazani(vazba.DataSource)
-            End If
+            If TypeOf vazba.DataSource Is BindingSource Then PripravSeznam(vazba.DataSource, seznamy)
             VyprazdniBezRadku(vazba)
         Next
         If ovladac.DataBindings.Count > 0 Then AddHandler ovladac.Validated, AddressOf ZapisVazby
+        Dim mrizka = TryCast(ovladac, DataGridView)
+        If mrizka IsNot Nothing AndAlso TypeOf mrizka.DataSource Is BindingSource Then
+            PripravSeznam(mrizka.DataSource, seznamy)
+            SrovnejRadky(mrizka, mrizka.DataSource)
+        End If
         For Each dite As Control In ovladac.Controls
             PripravVazby(dite, seznamy)
         Next
+    End Sub
+
+    Private Sub PripravSeznam(seznam As BindingSource, seznamy As HashSet(Of BindingSource))
+        If Not seznamy.Add(seznam) Then Exit Sub
+        PrejdiNaNovyRadek(seznam)
+        OhlasPosunPoSmazani(seznam)
+    End Sub
+
+    ''' <summary>
+    ''' Mono přidá do mřížky řádek za každé ItemAdded, i za to, které DataView ohlásí znovu při potvrzení
+    ''' nového řádku (EndEdit), a po AddNew do prázdného seznamu nechá mřížku bez aktuální buňky. Řádek
+    ''' navíc proto odebere a mřížku bez aktuální buňky načte znovu, jako ve Windows.
+    ''' </summary>
+    Private Sub SrovnejRadky(mrizka As DataGridView, seznam As BindingSource)
+        AddHandler seznam.ListChanged, Sub(sender, e)
+                                            If e.ListChangedType <> ComponentModel.ListChangedType.ItemAdded OrElse mrizka.DataSource IsNot seznam Then Exit Sub
+                                            If mrizka.RowCount > seznam.Count Then mrizka.Rows.RemoveAt(mrizka.RowCount - 1)
+                                            If mrizka.CurrentCell Is Nothing Then seznam.ResetBindings(False)
+                                        End Sub
     End Sub
 
     ''' <summary>Vyprázdní textové pole, když jeho seznam nemá žádný řádek; Mono v něm nechá poslední hodnotu.</summary>
@@ -79,11 +100,18 @@ Module MonoOpravy
     ''' Dá sloupcům mřížky buňky, jaké má ve Windows: comboboxová ukazuje popis (DisplayMember) a ukládá
     ''' klíč (ValueMember), textová pustí text, který nejde převést na typ sloupce, ke kontrole
     ''' v CellValidating (Mono ho jinak hlásí jen jako DataError). Řádek, kterému kreslení (RowPostPaint)
-    ''' změní barvu, znovu překreslí, jako to dělají Windows. Volá se dřív, než mřížka dostane řádky;
-    ''' mimo Mono nedělá nic.
+    ''' změní barvu, znovu překreslí, jako to dělají Windows. Řádek pro nový záznam skryje, protože s ním
+    ''' Mono zachází chybně (program končí nebo míchá buňky); řádky se přidávají tlačítkem + navigátoru.
+    ''' Volá se dřív, než mřížka dostane řádky; mimo Mono nedělá nic.
     ''' </summary>
     Public Sub PripravMrizku(mrizka As DataGridView)
         If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        mrizka.AllowUserToAddRows = False
+        AddHandler mrizka.PreviewKeyDown, Sub(sender, e) If e.KeyCode = Keys.Tab Then UpravBunkuNovehoRadku(mrizka)
+        AddHandler mrizka.MouseDown, Sub(sender, e)
+                                         Dim cil = mrizka.HitTest(e.X, e.Y)
+                                         If New Point(cil.ColumnIndex, cil.RowIndex) <> mrizka.CurrentCellAddress Then UpravBunkuNovehoRadku(mrizka)
+                                     End Sub
         Dim barva As Color
         AddHandler mrizka.RowPrePaint, Sub(sender, e) barva = mrizka.Rows(e.RowIndex).DefaultCellStyle.BackColor
         AddHandler mrizka.RowPostPaint, Sub(sender, e)
@@ -100,6 +128,20 @@ Module MonoOpravy
         Next
     End Sub
 
+    ''' <summary>
+    ''' Ve Windows projde buňka kontrolou (CellValidating) při každém odchodu, Mono ji kontroluje jen
+    ''' z úpravy. Buňku nového, dosud neuloženého řádku proto před odchodem (Tab, klik) otevře k úpravě,
+    ''' aby ji kontrola, když neprojde, podržela; pak úpravu zase zavře, jako by nezačala. Buňky
+    ''' uložených řádků kontrolou už prošly.
+    ''' </summary>
+    Private Sub UpravBunkuNovehoRadku(mrizka As DataGridView)
+        Dim radek = TryCast(mrizka.CurrentRow?.DataBoundItem, DataRowView)
+        If radek Is Nothing OrElse (radek.Row.RowState And (DataRowState.Detached Or DataRowState.Added)) = 0 OrElse mrizka.IsCurrentCellInEditMode Then Exit Sub
+        Dim bunka As DataGridViewCell = mrizka.CurrentCell
+        mrizka.BeginEdit(False)
+        mrizka.BeginInvoke(Sub() If mrizka.CurrentCell Is bunka AndAlso mrizka.IsCurrentCellInEditMode Then mrizka.CancelEdit())
+    End Sub
+
     Private Class ComboBunka
         Inherits DataGridViewComboBoxCell
 
@@ -108,6 +150,13 @@ Module MonoOpravy
             If i > -1 Then Return CType(DataSource, BindingSource)(i)(DisplayMember)
             Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
         End Function
+
+        ''' <summary>Seznam v úpravě ukáže hodnotu buňky (prázdnou bez výběru); Mono v něm nechá první položku zdroje.</summary>
+        Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+            Dim seznam = DirectCast(DataGridView.EditingControl, ComboBox)
+            seznam.SelectedIndex = seznam.FindStringExact(initialFormattedValue)
+        End Sub
 
         Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As ComponentModel.TypeConverter, valueTypeConverter As ComponentModel.TypeConverter) As Object
             Dim i As Integer = Najdi(DisplayMember, formattedValue)

@@ -22,13 +22,10 @@ Public Class frmMaterial
 
     Private Sub frmMaterial_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Units are loaded first so the unit combo column already has its list when material rows
-        ' bind. The grid is bound only after filling: Mono's DataGridView starts a new row when the
-        ' first rows reach the empty list it is bound to.
-        Me.dgvMaterial.DataSource = Nothing
+        ' bind.
         PripravMrizku(Me.dgvMaterial)
         Me.TblMerneJednotkyTableAdapter.Fill(Me.DsData.tblMerneJednotky)
         Me.TblMaterialTableAdapter.Fill(Me.DsData.tblMaterial)
-        Me.dgvMaterial.DataSource = Me.TblMaterialBindingSource
 
     End Sub
 

@@ -2,15 +2,12 @@ Public Class frmPalety
 
     Private Sub frmPalety_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The lookup tables are filled before the pallets so that the combo box columns can find a
-        ' display text for each pallet value as its row appears. The grid is bound only after
-        ' filling, as in frmMaterial.
-        Me.dgvPalety.DataSource = Nothing
+        ' display text for each pallet value as its row appears.
         PripravMrizku(Me.dgvPalety)
         Me.TblMaterialTableAdapter.Fill(Me.DsData.tblMaterial)
         Me.TblStavyPaletTableAdapter.Fill(Me.DsData.tblStavyPalet)
         Me.TblTypyPaletTableAdapter.Fill(Me.DsData.tblTypyPalet)
         Me.TblPaletyTableAdapter.Fill(Me.DsData.tblPalety)
-        Me.dgvPalety.DataSource = Me.TblPaletyBindingSource
 
     End Sub
 

@@ -117,16 +117,7 @@ Public Module Aplikace
 
     ''' <summary>Napíše do buňky mřížky text jako uživatel a opustí ji; vrátí, zda ji kontrola pustila (jen ve vlákně UI).</summary>
     Public Function Zadej(mrizka As DataGridView, radek As Integer, sloupec As String, text As String) As Boolean
-        mrizka.Focus()
-        mrizka.CurrentCell = mrizka.Rows(radek).Cells(mrizka.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sloupec).Index)
-        mrizka.BeginEdit(True)
-        Dim seznam = TryCast(mrizka.EditingControl, ComboBox)
-        If seznam Is Nothing Then
-            mrizka.EditingControl.Text = text
-        Else
-            seznam.SelectedIndex = seznam.FindStringExact(text)
-        End If
-        mrizka.NotifyCurrentCellDirty(True)
+        PisDoBunky(mrizka, radek, sloupec, text)
         Return mrizka.EndEdit()
     End Function
 
@@ -140,6 +131,25 @@ Public Module Aplikace
     Public Sub Klikni(tlacitko As Button)
         tlacitko.Focus()
         tlacitko.PerformClick()
+    End Sub
+
+    ''' <summary>Stiskne klávesu v ovládacím prvku s fokusem tak, jak ji předá smyčka zpráv (jen ve vlákně UI).</summary>
+    Public Sub Stiskni(ovladac As Control, klavesa As Keys)
+        ovladac.PreProcessControlMessage(Message.Create(ovladac.Handle, &H100, New IntPtr(klavesa), IntPtr.Zero))
+    End Sub
+
+    ''' <summary>Otevře buňku mřížky k úpravě a napíše do ní text (v seznamu vybere položku), aniž ji opustí (jen ve vlákně UI).</summary>
+    Public Sub PisDoBunky(mrizka As DataGridView, radek As Integer, sloupec As String, text As String)
+        mrizka.Focus()
+        mrizka.CurrentCell = mrizka.Rows(radek).Cells(mrizka.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sloupec).Index)
+        mrizka.BeginEdit(True)
+        Dim seznam = TryCast(mrizka.EditingControl, ComboBox)
+        If seznam Is Nothing Then
+            mrizka.EditingControl.Text = text
+        Else
+            seznam.SelectedIndex = seznam.FindStringExact(text)
+        End If
+        mrizka.NotifyCurrentCellDirty(True)
     End Sub
 
     ''' <summary>Napíše text do pole hledání v nabídce a stiskne Enter (jen ve vlákně UI).</summary>

@@ -21,39 +21,40 @@ Public Class MaterialTest
     End Sub
 
     <Fact>
-    Public Sub Pridat_NovyRadekDostaneNejvyssiCisloPlusJednaAPrevezmeUdaje()
-        Material(4, "Šroub", 2, 10, 50)
-        Material(7, "Hřebík", 1, 5, 100)
+    Public Sub Pridat_NaPrazdneTabulceIVedleRadkuJdeNaNovyRadekSDalsimCislemATabZPosledniBunkyHoPrevezme()
         Dim vysledek As String = NaUI(Function()
                                           Dim f = Obrazovka()
+                                          Dim stav = Function() f.dgvMaterial.RowCount & "/" & f.TblMaterialBindingSource.Count & " řádek " & f.dgvMaterial.CurrentCellAddress.Y & " číslo " & f.dgvMaterial.CurrentRow.Cells(0).Value
                                           f.BindingNavigatorAddNewItem.PerformClick()
-                                          Dim radek As Integer = f.dgvMaterial.Rows.Count - 2
-                                          Dim ok = Zadej(f.dgvMaterial, radek, "Nazev_Mat", "Matice") And Zadej(f.dgvMaterial, radek, "ID_Merna_Jed", "kg") And
-                                                   Zadej(f.dgvMaterial, radek, "Mnoz_Poj", "3") And Zadej(f.dgvMaterial, radek, "Mnoz_Do_Pal", "30") And
-                                                   Zadej(f.dgvMaterial, radek, "Datum", "2026-03-01") And Zadej(f.dgvMaterial, radek, "Koment", "nový")
-                                          Dim r As DataRowView = f.TblMaterialBindingSource(radek)
-                                          Return ok & "|" & String.Join("|", r.Row.ItemArray.Select(Function(h) If(TypeOf h Is Date, CDate(h).ToString("yyyy-MM-dd"), h.ToString())))
+                                          Dim text As String = stav()
+                                          Dim ok = Zadej(f.dgvMaterial, 0, "Nazev_Mat", "Matice") And Zadej(f.dgvMaterial, 0, "ID_Merna_Jed", "kg") And
+                                                   Zadej(f.dgvMaterial, 0, "Mnoz_Poj", "3") And Zadej(f.dgvMaterial, 0, "Mnoz_Do_Pal", "30") And Zadej(f.dgvMaterial, 0, "Datum", "2026-03-01")
+                                          PisDoBunky(f.dgvMaterial, 0, "Koment", "nový")
+                                          Stiskni(f.dgvMaterial.EditingControl, Keys.Tab)
+                                          f.BindingNavigatorAddNewItem.PerformClick()
+                                          Dim r As DataRowView = f.TblMaterialBindingSource(0)
+                                          Return text & ";" & ok & "|" & String.Join("|", r.Row.ItemArray.Select(Function(h) If(TypeOf h Is Date, CDate(h).ToString("yyyy-MM-dd"), h.ToString()))) & ";" & stav()
                                       End Function)
-        Assert.Equal("True|8|Matice|2|3|30|nový|2026-03-01", vysledek)
+        Assert.Equal("1/1 řádek 0 číslo 1;True|1|Matice|2|3|30|nový|2026-03-01;2/2 řádek 1 číslo 2", vysledek)
     End Sub
 
     <Fact>
-    Public Sub Ulozit_ZapiseVlozeneZmeneneISmazaneRadkyDoDatabaze()
+    Public Sub Ulozit_ZapiseZmenenySmazanyPosledniAVlozenyRadek()
         Material(1, "Šroub", 2, 10, 50)
-        Material(2, "Hřebík", 1, 5, 100)
+        Material(3, "Hřebík", 1, 5, 100)
         NaUI(Sub()
                  Dim f = Obrazovka()
-                 Zadej(f.dgvMaterial, 1, "Nazev_Mat", "Vrut")
-                 f.dgvMaterial.CurrentCell = f.dgvMaterial.Rows(0).Cells(0)
+                 Zadej(f.dgvMaterial, 0, "Nazev_Mat", "Vrut")
+                 f.dgvMaterial.CurrentCell = f.dgvMaterial.Rows(1).Cells(0)
                  f.BindingNavigatorDeleteItem.PerformClick()
                  f.BindingNavigatorAddNewItem.PerformClick()
-                 Dim novy As Integer = f.dgvMaterial.Rows.Count - 2
+                 Dim novy As Integer = f.dgvMaterial.CurrentCellAddress.Y
                  Zadej(f.dgvMaterial, novy, "Nazev_Mat", "Matice")
                  Zadej(f.dgvMaterial, novy, "ID_Merna_Jed", "ks")
                  f.TblMaterialBindingNavigatorSaveItem.PerformClick()
                  f.btnZavrit.PerformClick()
              End Sub)
-        Assert.Equal({"2|Vrut|1", "3|Matice|1"}, Radky("SELECT ID_Materialu, Nazev_Mat, ID_Merna_Jed FROM tblMaterial ORDER BY ID_Materialu"))
+        Assert.Equal({"1|Vrut|2", "2|Matice|1"}, Radky("SELECT ID_Materialu, Nazev_Mat, ID_Merna_Jed FROM tblMaterial ORDER BY ID_Materialu"))
         Dim poZnovuOtevreni As String = NaUI(Function() String.Join(";", Obrazovka().DsData.tblMaterial.Rows.Cast(Of DataRow)().Select(Function(r) r("Nazev_Mat"))))
         Assert.Equal("Vrut;Matice", poZnovuOtevreni)
     End Sub

@@ -22,15 +22,22 @@ Public Class PaletyTest
     End Sub
 
     <Fact>
-    Public Sub Pridat_NovaPaletaDostaneNejvyssiCisloPlusJedna()
+    Public Sub Pridat_NovaPaletaSDalsimCislemJeAktualniAPrazdnyStavPriTabuOdmitne()
         Paleta(3, "A-01", 1, 1, 20)
         Paleta(7, "B-02", 3, Nothing, 0)
-        Dim cislo As Object = NaUI(Function()
-                                       Dim f = Obrazovka()
-                                       f.BindingNavigatorAddNewItem.PerformClick()
-                                       Return f.dgvPalety.Rows(f.dgvPalety.Rows.Count - 2).Cells(0).Value
-                                   End Function)
-        Assert.Equal(8, cislo)
+        Dim vysledek As String = NaUI(Function()
+                                          Dim f = Obrazovka()
+                                          Dim mrizka As DataGridView = f.dgvPalety
+                                          f.BindingNavigatorAddNewItem.PerformClick()
+                                          Dim text As String = mrizka.RowCount & " řádek " & mrizka.CurrentCellAddress.Y & " číslo " & mrizka.CurrentRow.Cells(0).Value
+                                          mrizka.CurrentCell = mrizka.CurrentRow.Cells(2)
+                                          Stiskni(mrizka, Keys.Tab)
+                                          Application.DoEvents()
+                                          text &= ";" & mrizka.Rows(2).ErrorText & "|" & mrizka.CurrentCell.OwningColumn.DataPropertyName & "|" & mrizka.IsCurrentCellInEditMode
+                                          Dim ok As Boolean = Zadej(mrizka, 2, "ID_Stav_Pa", "Vyskladněná")
+                                          Return text & ";" & ok & "|" & mrizka.Rows(2).ErrorText & "|" & CType(f.TblPaletyBindingSource(2), DataRowView)("ID_Stav_Pa")
+                                      End Function)
+        Assert.Equal("3 řádek 2 číslo 8;Povinný údaj|ID_Stav_Pa|False;True||2", vysledek)
     End Sub
 
     <Fact>
@@ -44,7 +51,7 @@ Public Class PaletyTest
                  f.dgvPalety.CurrentCell = f.dgvPalety.Rows(0).Cells(0)
                  f.BindingNavigatorDeleteItem.PerformClick()
                  f.BindingNavigatorAddNewItem.PerformClick()
-                 Dim nova As Integer = f.dgvPalety.Rows.Count - 2
+                 Dim nova As Integer = f.dgvPalety.CurrentCellAddress.Y
                  Zadej(f.dgvPalety, nova, "ID_Typ_Palety", "Gitterbox")
                  Zadej(f.dgvPalety, nova, "ID_Stav_Pa", "Zaskladněná")
                  Zadej(f.dgvPalety, nova, "Adr_Ulo", "D-04")

@@ -87,9 +87,9 @@ Public Class PrehMatTest
                                           Napis(f.tbMnozPoj, "4")
                                           Napis(f.tbMaxDoPal, "40")
                                           Klikni(f.btnUlozit)
-                                          Return rezim & ";" & RezimEditace(f)
+                                          Return rezim & ";" & RezimEditace(f) & ":" & f.dgvMaterial.RowCount & "/" & f.TblMaterialBindingSource.Count
                                       End Function)
-        Assert.Equal("True:4;False", vysledek)
+        Assert.Equal("True:4;False:4/4", vysledek)
         Assert.Equal({"4|Podložka|3|4|40"}, Radky("SELECT ID_Materialu, Nazev_Mat, ID_Merna_Jed, Mnoz_Poj, Mnoz_Do_Pal FROM tblMaterial WHERE ID_Materialu = 4"))
     End Sub
 

@@ -104,9 +104,9 @@ Public Class PrehPalTest
                                           f.cmbTypPalety.Focus()
                                           f.cmbTypPalety.SelectedValue = 2
                                           Klikni(f.btnUlozit)
-                                          Return text & ";" & f.pnlUkladani.Enabled
+                                          Return text & ";" & f.pnlUkladani.Enabled & ":" & f.dgvPalety.RowCount & "/" & f.TblPaletyBindingSource.Count
                                       End Function)
-        Assert.Equal("5|Mimo|1|0|tbAdrUlo,cmbTypPalety;False", vysledek)
+        Assert.Equal("5|Mimo|1|0|tbAdrUlo,cmbTypPalety;False:5/5", vysledek)
         Assert.Equal("5|2|1|D-01||0", Palety()(4))
     End Sub
 
