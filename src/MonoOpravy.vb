@@ -24,6 +24,7 @@ Module MonoOpravy
             VyprazdniBezRadku(vazba)
         Next
         If ovladac.DataBindings.Count > 0 Then AddHandler ovladac.Validated, AddressOf ZapisVazby
+        If TypeOf ovladac Is BindingNavigator Then AddHandler DirectCast(ovladac, BindingNavigator).ItemClicked, AddressOf ValidujAktivniMrizku
         Dim mrizka = TryCast(ovladac, DataGridView)
         If mrizka IsNot Nothing AndAlso TypeOf mrizka.DataSource Is BindingSource Then
             PripravSeznam(mrizka.DataSource, seznamy)
@@ -32,6 +33,19 @@ Module MonoOpravy
         For Each dite As Control In ovladac.Controls
             PripravVazby(dite, seznamy)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Za ContainerControl.Validate, které Mono neprovádí: formulář jím při uložení z navigátoru (jehož
+    ''' položka fokus nepřebírá) zapíše buňku, která se ještě upravuje. Před akcí položky proto ukončí
+    ''' úpravu buňky aktivní mřížky i s její kontrolou (CellValidating), jako ve Windows.
+    ''' </summary>
+    Private Sub ValidujAktivniMrizku(sender As Object, e As ToolStripItemClickedEventArgs)
+        Dim ovladac As Control = DirectCast(sender, Control).FindForm().ActiveControl
+        While ovladac IsNot Nothing AndAlso Not TypeOf ovladac Is DataGridView
+            ovladac = ovladac.Parent
+        End While
+        If ovladac IsNot Nothing Then DirectCast(ovladac, DataGridView).EndEdit()
     End Sub
 
     Private Sub PripravSeznam(seznam As BindingSource, seznamy As HashSet(Of BindingSource))

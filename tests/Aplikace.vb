@@ -138,6 +138,14 @@ Public Module Aplikace
         ovladac.PreProcessControlMessage(Message.Create(ovladac.Handle, &H100, New IntPtr(klavesa), IntPtr.Zero))
     End Sub
 
+    ''' <summary>Klikne myší na položku lišty: najede na ni, stiskne a pustí tlačítko (jen ve vlákně UI).</summary>
+    Public Sub KlikniMysi(polozka As ToolStripItem)
+        Dim mys As New MouseEventArgs(MouseButtons.Left, 1, polozka.Bounds.X + polozka.Bounds.Width \ 2, polozka.Bounds.Y + polozka.Bounds.Height \ 2, 0)
+        For Each udalost In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
+            GetType(ToolStrip).GetMethod(udalost, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(polozka.Owner, {mys})
+        Next
+    End Sub
+
     ''' <summary>Otevře buňku mřížky k úpravě a napíše do ní text (v seznamu vybere položku), aniž ji opustí (jen ve vlákně UI).</summary>
     Public Sub PisDoBunky(mrizka As DataGridView, radek As Integer, sloupec As String, text As String)
         mrizka.Focus()

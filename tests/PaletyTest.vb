@@ -62,6 +62,20 @@ Public Class PaletyTest
         Assert.Equal({"7|1|2|C-03||0", "8|3|1|D-04|1|15"}, Radky("SELECT ID_Palety, ID_Typ_Palety, ID_Stav_Pa, Adr_Ulo, ID_Materialu, Mnoz_Pa FROM tblPalety ORDER BY ID_Palety"))
     End Sub
 
+    ''' <summary>Uložit kliknutím myší, když se seznam nebo množství ještě upravuje: zapíše je.</summary>
+    <Theory>
+    <InlineData("ID_Stav_Pa", "Vyskladněná", "2|20")>
+    <InlineData("Mnoz_Pa", "25", "1|25")>
+    Public Sub Ulozit_ZapiseBunkuVUprave(sloupec As String, text As String, ulozeno As String)
+        Paleta(3, "A-01", 1, 1, 20)
+        NaUI(Sub()
+                 Dim f = Obrazovka()
+                 PisDoBunky(f.dgvPalety, 0, sloupec, text)
+                 KlikniMysi(f.TblPaletyBindingNavigatorSaveItem)
+             End Sub)
+        Assert.Equal({ulozeno}, Radky("SELECT ID_Stav_Pa, Mnoz_Pa FROM tblPalety"))
+    End Sub
+
     <Theory>
     <InlineData("ID_Typ_Palety", "", "Povinný údaj")>
     <InlineData("ID_Stav_Pa", "", "Povinný údaj")>
