@@ -114,9 +114,9 @@ Module MonoOpravy
     ''' Dá sloupcům mřížky buňky, jaké má ve Windows: comboboxová ukazuje popis (DisplayMember) a ukládá
     ''' klíč (ValueMember), textová pustí text, který nejde převést na typ sloupce, ke kontrole
     ''' v CellValidating (Mono ho jinak hlásí jen jako DataError). Řádek, kterému kreslení (RowPostPaint)
-    ''' změní barvu, znovu překreslí, jako to dělají Windows. Řádek pro nový záznam skryje, protože s ním
-    ''' Mono zachází chybně (program končí nebo míchá buňky); řádky se přidávají tlačítkem + navigátoru.
-    ''' Volá se dřív, než mřížka dostane řádky; mimo Mono nedělá nic.
+    ''' změní barvu nebo kontrola chybu (ErrorText), znovu překreslí, jako to dělají Windows. Řádek pro
+    ''' nový záznam skryje, protože s ním Mono zachází chybně (program končí nebo míchá buňky); řádky se
+    ''' přidávají tlačítkem + navigátoru. Volá se dřív, než mřížka dostane řádky; mimo Mono nedělá nic.
     ''' </summary>
     Public Sub PripravMrizku(mrizka As DataGridView)
         If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
@@ -126,6 +126,7 @@ Module MonoOpravy
                                          Dim cil = mrizka.HitTest(e.X, e.Y)
                                          If New Point(cil.ColumnIndex, cil.RowIndex) <> mrizka.CurrentCellAddress Then UpravBunkuNovehoRadku(mrizka)
                                      End Sub
+        AddHandler mrizka.RowErrorTextChanged, Sub(sender, e) mrizka.InvalidateRow(e.Row.Index)
         Dim barva As Color
         AddHandler mrizka.RowPrePaint, Sub(sender, e) barva = mrizka.Rows(e.RowIndex).DefaultCellStyle.BackColor
         AddHandler mrizka.RowPostPaint, Sub(sender, e)

@@ -160,6 +160,24 @@ Public Module Aplikace
         mrizka.NotifyCurrentCellDirty(True)
     End Sub
 
+    ''' <summary>Nechá program vykreslit, co čeká na vykreslení (jen ve vlákně UI).</summary>
+    Public Sub Vykresli()
+        For i As Integer = 1 To 10
+            Application.DoEvents()
+            Thread.Sleep(30)
+        Next
+    End Sub
+
+    ''' <summary>Zda je v záhlaví řádku mřížky na obrazovce vidět červená ikona chyby (jen ve vlákně UI).</summary>
+    Public Function IkonaChyby(mrizka As DataGridView, radek As Integer) As Boolean
+        Vykresli()
+        Dim zahlavi As Rectangle = mrizka.GetCellDisplayRectangle(-1, radek, False)
+        Using obraz As New Bitmap(zahlavi.Width, zahlavi.Height), g As Graphics = Graphics.FromImage(obraz)
+            g.CopyFromScreen(mrizka.PointToScreen(zahlavi.Location), Point.Empty, zahlavi.Size)
+            Return Enumerable.Range(0, zahlavi.Width * zahlavi.Height).Select(Function(i) obraz.GetPixel(i Mod zahlavi.Width, i \ zahlavi.Width)).Any(Function(b) b.R > 200 AndAlso b.G < 80 AndAlso b.B < 80)
+        End Using
+    End Function
+
     ''' <summary>Napíše text do pole hledání v nabídce a stiskne Enter (jen ve vlákně UI).</summary>
     Public Sub HledejEnter(pole As ToolStripTextBox, text As String)
         pole.Text = text

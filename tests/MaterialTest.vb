@@ -59,17 +59,18 @@ Public Class MaterialTest
         Assert.Equal("Vrut;Matice", poZnovuOtevreni)
     End Sub
 
-    ''' <summary>Uložit kliknutím myší, když se buňka ještě upravuje: zapíše ji, jen když projde kontrolou.</summary>
+    ''' <summary>Uložit kliknutím myší, když se buňka ještě upravuje: zapíše ji, jen když projde kontrolou, jinak ukáže chybu řádku.</summary>
     <Theory>
-    <InlineData("Nazev_Mat", "Hřebík", "Hřebík|10", "|False")>
-    <InlineData("Mnoz_Poj", "deset", "Šroub|10", "Zadejte celé číslo|True")>
+    <InlineData("Nazev_Mat", "Hřebík", "Hřebík|10", "|False|False")>
+    <InlineData("Mnoz_Poj", "deset", "Šroub|10", "Zadejte celé číslo|True|True")>
     Public Sub Ulozit_BunkaVUprave(sloupec As String, text As String, ulozeno As String, stavBunky As String)
         Material(1, "Šroub", 2, 10, 50)
         Dim stav As String = NaUI(Function()
                                       Dim f = Obrazovka()
                                       PisDoBunky(f.dgvMaterial, 0, sloupec, text)
+                                      Vykresli()
                                       KlikniMysi(f.TblMaterialBindingNavigatorSaveItem)
-                                      Return f.dgvMaterial.Rows(0).ErrorText & "|" & f.dgvMaterial.IsCurrentCellInEditMode
+                                      Return f.dgvMaterial.Rows(0).ErrorText & "|" & f.dgvMaterial.IsCurrentCellInEditMode & "|" & IkonaChyby(f.dgvMaterial, 0)
                                   End Function)
         Assert.Equal(stavBunky, stav)
         Assert.Equal({ulozeno}, Radky("SELECT Nazev_Mat, Mnoz_Poj FROM tblMaterial"))

@@ -28,10 +28,7 @@ Public Class PrehPalTest
     Public Sub Prehled_BarviRadkyPodleStavuHnedPoOtevreniAPrvniPosledniPresouvaji()
         Dim vysledek As String = NaUI(Function()
                                           Dim f = Obrazovka()
-                                          For i As Integer = 1 To 10
-                                              Application.DoEvents()
-                                              Threading.Thread.Sleep(30)
-                                          Next
+                                          Vykresli()
                                           Dim barvy As String = String.Join(",", f.dgvPalety.Rows.Cast(Of DataGridViewRow)().Select(Function(r) BarvaNaObrazovce(f.dgvPalety, r.Index)))
                                           f.btnPosledni.PerformClick()
                                           Dim posledni As String = f.tbIDPalety.Text
