@@ -168,14 +168,18 @@ Public Module Aplikace
         Next
     End Sub
 
+    ''' <summary>Body obrazovky v obdélníku ovládacího prvku, jak jsou opravdu vykresleny (jen ve vlákně UI).</summary>
+    Public Function NaObrazovce(ovladac As Control, oblast As Rectangle) As List(Of Color)
+        Using obraz As New Bitmap(oblast.Width, oblast.Height), g As Graphics = Graphics.FromImage(obraz)
+            g.CopyFromScreen(ovladac.PointToScreen(oblast.Location), Point.Empty, oblast.Size)
+            Return Enumerable.Range(0, oblast.Width * oblast.Height).Select(Function(i) obraz.GetPixel(i Mod oblast.Width, i \ oblast.Width)).ToList()
+        End Using
+    End Function
+
     ''' <summary>Zda je v záhlaví řádku mřížky na obrazovce vidět červená ikona chyby (jen ve vlákně UI).</summary>
     Public Function IkonaChyby(mrizka As DataGridView, radek As Integer) As Boolean
         Vykresli()
-        Dim zahlavi As Rectangle = mrizka.GetCellDisplayRectangle(-1, radek, False)
-        Using obraz As New Bitmap(zahlavi.Width, zahlavi.Height), g As Graphics = Graphics.FromImage(obraz)
-            g.CopyFromScreen(mrizka.PointToScreen(zahlavi.Location), Point.Empty, zahlavi.Size)
-            Return Enumerable.Range(0, zahlavi.Width * zahlavi.Height).Select(Function(i) obraz.GetPixel(i Mod zahlavi.Width, i \ zahlavi.Width)).Any(Function(b) b.R > 200 AndAlso b.G < 80 AndAlso b.B < 80)
-        End Using
+        Return NaObrazovce(mrizka, mrizka.GetCellDisplayRectangle(-1, radek, False)).Any(Function(b) b.R > 200 AndAlso b.G < 80 AndAlso b.B < 80)
     End Function
 
     ''' <summary>Napíše text do pole hledání v nabídce a stiskne Enter (jen ve vlákně UI).</summary>

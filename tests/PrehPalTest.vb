@@ -41,11 +41,8 @@ Public Class PrehPalTest
     ''' <summary>Barva, kterou je řádek mřížky opravdu vykreslen na obrazovce (vybraný řádek o 5/6 tmavší).</summary>
     Private Shared Function BarvaNaObrazovce(mrizka As DataGridView, radek As Integer) As String
         Dim bunka As Rectangle = mrizka.GetCellDisplayRectangle(3, radek, False)
-        Using obraz As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(obraz)
-            g.CopyFromScreen(mrizka.PointToScreen(New Point(bunka.Right - 3, bunka.Top + 3)), Point.Empty, New Size(1, 1))
-            Dim barva As Color = obraz.GetPixel(0, 0)
-            Return barva.R & " " & barva.G & " " & barva.B
-        End Using
+        Dim barva As Color = NaObrazovce(mrizka, New Rectangle(bunka.Right - 3, bunka.Top + 3, 1, 1))(0)
+        Return barva.R & " " & barva.G & " " & barva.B
     End Function
 
     <Fact>
