@@ -38,11 +38,12 @@ Module Globals
     Public Sub SpustActionSQL(strSQL As String)
         Dim pripojeni_db As String = My.Settings.csData
         Try
-            Dim db_novy As New SqlConnection(pripojeni_db)
-            Dim cmd As New SqlCommand(strSQL, db_novy)
-            db_novy.Open()
-            cmd.ExecuteNonQuery()
-            db_novy.Close()
+            Using db_novy As New SqlConnection(pripojeni_db)
+                Dim cmd As New SqlCommand(strSQL, db_novy)
+                db_novy.Open()
+                cmd.ExecuteNonQuery()
+                db_novy.Close()
+            End Using
         Catch ex As SqlException
             ' Errors are only shown, not rethrown, so callers cannot detect a failed command.
             MsgBox("Nastala chyba spouštění dotazu: " & strSQL & vbNewLine & vbNewLine & ex.ToString)
@@ -79,9 +80,14 @@ Module Globals
         If tabulka.Rows.Count = 0 Then
             Return 0
         Else
-            Dim max As Integer
-            max = CInt(tabulka.Compute("MAX (" & klicovy_sloupec & ")", ""))
-            Return max
+            Dim max As Object
+            max = tabulka.Compute("MAX (" & klicovy_sloupec & ")", "")
+            ' Compute skips deleted rows, but until they are saved their numbers are still taken.
+            For Each smazany As DataRow In tabulka.Select("", "", DataViewRowState.Deleted)
+                If IsDBNull(max) OrElse smazany(klicovy_sloupec, DataRowVersion.Original) > max Then max = smazany(klicovy_sloupec, DataRowVersion.Original)
+            Next
+            ' A column of NULLs still gives DBNull, read as 0.
+            Return If(IsDBNull(max), 0, CInt(max))
         End If
     End Function
 

@@ -32,7 +32,8 @@ Public Class frmMaterial
     Private Sub btnZavrit_Click(sender As Object, e As EventArgs) Handles btnZavrit.Click
 
         ' GetChanges returns Nothing when no edits are pending, so the question appears only after
-        ' changes; answering No closes without saving.
+        ' changes; answering No closes without saving. The row still in edit is committed first.
+        Me.TblMaterialBindingSource.EndEdit()
         If IsNothing(Me.DsData.GetChanges()) = False Then
 
             Dim exit_value As MsgBoxResult = MsgBox("Chcete před zavřením uložit změny v datech?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "DATA BYLA ZMĚNĚNA")

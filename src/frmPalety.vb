@@ -27,6 +27,8 @@ Public Class frmPalety
 
     Private Sub btnZavrit_Click(sender As Object, e As EventArgs) Handles btnZavrit.Click
         'Ukládání dat řeším tady
+        ' The row still in edit is committed first, so that GetChanges sees its changes.
+        Me.TblPaletyBindingSource.EndEdit()
         If Not IsNothing(Me.DsData.GetChanges) Then
             ' GetChanges is Nothing when no row has changed, so the question is asked only when
             ' there is something unsaved.

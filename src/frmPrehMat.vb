@@ -34,7 +34,7 @@ Public Class frmPrehMat
     Private Sub RefreshRazeni()
         If Me.rbRaditCisloMat.Checked Then
             Me.TblMaterialBindingSource.Sort = "ID_Materialu ASC"
-        Else
+        ElseIf Me.rbRaditNazevMat.Checked Then
             Me.TblMaterialBindingSource.Sort = "Nazev_Mat ASC"
 
         End If
@@ -87,7 +87,7 @@ Public Class frmPrehMat
             Catch ex As Exception
 
             End Try
-            cmsHledej.Text = ""
+            tstbHledani.Text = ""
             Me.cmsHledej.Hide()
         End If
     End Sub
@@ -105,8 +105,8 @@ Public Class frmPrehMat
     End Sub
 
     Private Sub TblMaterialBindingSource_PositionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TblMaterialBindingSource.PositionChanged
-        ' Mono raises PositionChanged also when there is no current material: while the form is
-        ' built and, with position -1, while the materials load.
+        ' PositionChanged comes also when there is no current material: after the only material is
+        ' deleted and, under Mono, while the form is built and the materials load.
         If Me.TblMaterialBindingSource.Position < 0 Then Exit Sub
         ' The total comes from the pallets loaded on this form, not from the database.
         Dim dalsiCriteria As String = "ID_Materialu = " & Me.TblMaterialBindingSource.Current("ID_Materialu")

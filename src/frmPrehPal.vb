@@ -382,8 +382,9 @@ Public Class frmPrehPal
         Dim nMaxMnozNaPa As Integer = CInt(TblMaterialBindingSource.Current("Mnoz_Do_Pal"))
 
         Dim nMnozNove As Integer
+        ' Val reads an empty field as 0, so OK then leaves the quantity as it is.
         If rbPridat.Checked = True Then
-            nMnozNove = Integer.Parse(mtbMnozstvi.Text) + nMnoz
+            nMnozNove = CInt(Val(mtbMnozstvi.Text)) + nMnoz
             'Vyzkousim, jestli by se to tam všechno vešlo
             If nMnozNove > nMaxMnozNaPa Then
                 MsgBox("Tolik se do palety nevejde.", vbOKOnly + vbInformation, "INFORMACE")
@@ -391,7 +392,7 @@ Public Class frmPrehPal
                 Exit Sub
             End If
         Else
-            nMnozNove = nMnoz - Integer.Parse(mtbMnozstvi.Text)
+            nMnozNove = nMnoz - CInt(Val(mtbMnozstvi.Text))
             If nMnozNove < 0 Then
                 MsgBox("Nové množství by bylo záporné.", vbOKOnly + vbInformation, "INFORMACE")
                 RefreshNavrhovanemnozstvi()
@@ -461,7 +462,7 @@ Public Class frmPrehPal
                 If pos > -1 Then TblPaletyBindingSource.Position = pos
             Catch
             End Try
-            cmsHledej.Text = ""
+            tstbHledani.Text = ""
             cmsHledej.Hide()
         End If
     End Sub

@@ -39,9 +39,21 @@ Public Class MaterialTest
     End Sub
 
     <Fact>
+    Public Sub Pridat_PoSmazaniJedinehoRadkuDostaneNovyRadekDalsiCislo()
+        Material(4, "Šroub", 2, 10, 50)
+        Dim cislo As Object = NaUI(Function()
+                                       Dim f = Obrazovka()
+                                       f.BindingNavigatorDeleteItem.PerformClick()
+                                       f.BindingNavigatorAddNewItem.PerformClick()
+                                       Return f.dgvMaterial.CurrentRow.Cells(0).Value
+                                   End Function)
+        Assert.Equal(5, cislo)
+    End Sub
+
+    <Fact>
     Public Sub Ulozit_ZapiseZmenenySmazanyPosledniAVlozenyRadek()
         Material(1, "Šroub", 2, 10, 50)
-        Material(3, "Hřebík", 1, 5, 100)
+        Material(2, "Hřebík", 1, 5, 100)
         NaUI(Sub()
                  Dim f = Obrazovka()
                  Zadej(f.dgvMaterial, 0, "Nazev_Mat", "Vrut")
@@ -54,7 +66,7 @@ Public Class MaterialTest
                  f.TblMaterialBindingNavigatorSaveItem.PerformClick()
                  f.btnZavrit.PerformClick()
              End Sub)
-        Assert.Equal({"1|Vrut|2", "2|Matice|1"}, Radky("SELECT ID_Materialu, Nazev_Mat, ID_Merna_Jed FROM tblMaterial ORDER BY ID_Materialu"))
+        Assert.Equal({"1|Vrut|2", "3|Matice|1"}, Radky("SELECT ID_Materialu, Nazev_Mat, ID_Merna_Jed FROM tblMaterial ORDER BY ID_Materialu"))
         Dim poZnovuOtevreni As String = NaUI(Function() String.Join(";", Obrazovka().DsData.tblMaterial.Rows.Cast(Of DataRow)().Select(Function(r) r("Nazev_Mat"))))
         Assert.Equal("Vrut;Matice", poZnovuOtevreni)
     End Sub
@@ -100,6 +112,24 @@ Public Class MaterialTest
         Assert.Equal({"Chcete před zavřením uložit změny v datech?"}, otazky)
         Assert.Equal({ulozenyNazev, "Hřebík"}, Radky("SELECT Nazev_Mat FROM tblMaterial ORDER BY ID_Materialu"))
         Assert.True(NaUI(AddressOf JenMenu))
+    End Sub
+
+    ''' <summary>Zavřít, když uživatel řádek upravil nebo přidal a neopustil ho: i tak se zeptá a Ano ho uloží.</summary>
+    <Theory>
+    <InlineData(False, "Vrut|2")>
+    <InlineData(True, "Šroub|2;Vrut|1")>
+    Public Sub Zavrit_ZmenaVAktualnimRadku_ZeptaSeAUlozi(pridat As Boolean, ulozeno As String)
+        Material(1, "Šroub", 2, 10, 50)
+        Dim otazky = SOdpovedi(DialogResult.Yes, Sub()
+                                                     Dim f = Obrazovka()
+                                                     If pridat Then f.BindingNavigatorAddNewItem.PerformClick()
+                                                     Dim radek As Integer = f.dgvMaterial.CurrentCellAddress.Y
+                                                     Zadej(f.dgvMaterial, radek, "Nazev_Mat", "Vrut")
+                                                     If pridat Then Zadej(f.dgvMaterial, radek, "ID_Merna_Jed", "ks")
+                                                     Klikni(f.btnZavrit)
+                                                 End Sub)
+        Assert.Equal({"Chcete před zavřením uložit změny v datech?"}, otazky)
+        Assert.Equal(ulozeno, String.Join(";", Radky("SELECT Nazev_Mat, ID_Merna_Jed FROM tblMaterial ORDER BY ID_Materialu")))
     End Sub
 
     <Fact>

@@ -87,16 +87,17 @@ Public Class PaletyTest
     End Sub
 
     <Theory>
-    <InlineData(DialogResult.Yes, "C-03")>
-    <InlineData(DialogResult.No, "A-01")>
-    Public Sub Zavrit_SeZmenami_ZeptaSeUlozi(odpoved As DialogResult, ulozenaAdresa As String)
+    <InlineData(DialogResult.Yes, "C-03", True)>
+    <InlineData(DialogResult.No, "A-01", True)>
+    <InlineData(DialogResult.Yes, "C-03", False)>
+    Public Sub Zavrit_SeZmenami_ZeptaSeUlozi(odpoved As DialogResult, ulozenaAdresa As String, opustitRadek As Boolean)
         Paleta(3, "A-01", 1, 1, 20)
         Paleta(7, "B-02", 3, Nothing, 0)
         Dim otazky = SOdpovedi(odpoved, Sub()
                                             Dim f = Obrazovka()
                                             Zadej(f.dgvPalety, 0, "Adr_Ulo", "C-03")
-                                            f.dgvPalety.CurrentCell = f.dgvPalety.Rows(1).Cells(0)
-                                            f.btnZavrit.PerformClick()
+                                            If opustitRadek Then f.dgvPalety.CurrentCell = f.dgvPalety.Rows(1).Cells(0)
+                                            Klikni(f.btnZavrit)
                                         End Sub)
         Assert.Equal({"Chcete před zavřením uložit změny v datech?"}, otazky)
         Assert.Equal({ulozenaAdresa}, Radky("SELECT Adr_Ulo FROM tblPalety WHERE ID_Palety = 3"))

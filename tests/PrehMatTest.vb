@@ -163,6 +163,20 @@ Public Class PrehMatTest
     End Sub
 
     <Fact>
+    Public Sub Odstranit_JedinyMaterialNechaPrazdnyPrehledKterySeZnovuOtevre()
+        Sql("DELETE FROM tblMaterial WHERE ID_Materialu <> 1")
+        Dim zbyva As String = NaUI(Function()
+                                       Dim f = Obrazovka()
+                                       f.btnOdstranit.PerformClick()
+                                       Dim text As String = f.dgvMaterial.RowCount
+                                       f.btnZavrit.PerformClick()
+                                       Return text & ";" & Obrazovka().dgvMaterial.RowCount
+                                   End Function)
+        Assert.Equal("0;0", zbyva)
+        Assert.Empty(Radky("SELECT * FROM tblMaterial"))
+    End Sub
+
+    <Fact>
     Public Sub Zavrit_ZavreObrazovkuAUkazeMenu()
         NaUI(Sub() Obrazovka().btnZavrit.PerformClick())
         Assert.True(NaUI(AddressOf JenMenu))

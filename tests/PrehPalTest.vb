@@ -179,9 +179,13 @@ Public Class PrehPalTest
                                                     Klikni(f.btnOKMnozstvi)
                                                     Klikni(f.btnStornoMnozstvi)
                                                     navrh &= "|" & f.btnZmenaObsahu.Enabled & "|" & f.btnOKMnozstvi.Enabled
+                                                    f.btnZmenaObsahu.PerformClick()
+                                                    Napis(f.mtbMnozstvi, "")
+                                                    Klikni(f.btnOKMnozstvi)
+                                                    navrh &= "|" & f.btnZmenaObsahu.Enabled
                                                 End Sub)
         Assert.Equal({"Paleta 1 není vyskladněna", "Tolik se do palety nevejde."}, zpravy)
-        Assert.Equal("47|True|False", navrh)
+        Assert.Equal("47|True|False|True", navrh)
         Assert.Equal("2|1|2|A-02|1|50", Palety()(1))
     End Sub
 
