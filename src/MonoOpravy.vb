@@ -104,6 +104,7 @@ Module MonoOpravy
 
     Private Sub ZapisVazby(sender As Object, e As EventArgs)
         For Each vazba As Binding In DirectCast(sender, Control).DataBindings
+            If vazba.BindingManagerBase.Count = 0 Then Continue For ' bez řádku není kam zapsat; Mono by na Current spadlo
             Dim radek = TryCast(vazba.BindingManagerBase.Current, ComponentModel.IEditableObject)
             If radek IsNot Nothing Then radek.BeginEdit()
             vazba.WriteValue()

@@ -92,6 +92,7 @@ Public Class frmPrehMat
         End If
     End Sub
     Private Sub btnOdstranit_Click(sender As System.Object, e As System.EventArgs) Handles btnOdstranit.Click
+        If Me.TblMaterialBindingSource.Position < 0 Then Exit Sub ' bez materiálu není co mazat
         ' This checks the database, not the loaded pallets. Any pallet row for this material
         ' blocks deletion.
         If (SpustSQL("SELECT * FROM tblPalety WHERE ID_Materialu=" & Me.TblMaterialBindingSource.Current("ID_Materialu"))).Count > 0 Then

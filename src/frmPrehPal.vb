@@ -123,6 +123,7 @@ Public Class frmPrehPal
     End Sub
 
     Private Sub btnZaskladnit_Click(sender As Object, e As EventArgs) Handles btnZaskladnit.Click
+        If TblPaletyBindingSource.Position < 0 Then Exit Sub ' bez palety (prázdný přehled) není co měnit
         ' Transit becomes in stock; any other state becomes transit.
         If TblPaletyBindingSource.Current("ID_Stav_Pa") = StavyPalet.VDoprave Then
             TblPaletyBindingSource.Current("ID_Stav_Pa") = StavyPalet.Zaskladnena
@@ -134,6 +135,7 @@ Public Class frmPrehPal
     End Sub
 
     Private Sub btnVyskladnit_Click(sender As Object, e As EventArgs) Handles btnVyskladnit.Click
+        If TblPaletyBindingSource.Position < 0 Then Exit Sub ' bez palety (prázdný přehled) není co měnit
         If TblPaletyBindingSource.Current("ID_Stav_Pa") = StavyPalet.VDoprave Then
             TblPaletyBindingSource.Current("ID_Stav_Pa") = StavyPalet.Vyskladnena
         Else
@@ -192,6 +194,7 @@ Public Class frmPrehPal
     ''' Only an empty pallet can be removed.
     ''' </summary>
     Private Sub btnOdstranit_Click(sender As Object, e As EventArgs) Handles btnOdstranit.Click
+        If TblPaletyBindingSource.Position < 0 Then Exit Sub ' bez palety (prázdný přehled) není co měnit
         'validace množství 0:
         If CDbl(tbMnozPa.Text) <> 0 Then
             'velmi malá bezpečnostní brzda proti nezkušenému člověku 
@@ -302,6 +305,7 @@ Public Class frmPrehPal
     End Sub
 
     Private Sub btnZmenit_Click(sender As Object, e As EventArgs) Handles btnZmenit.Click
+        If TblPaletyBindingSource.Position < 0 Then Exit Sub ' bez palety (prázdný přehled) není co měnit
         ' A pallet can be moved only while it is out of stock.
         If TblPaletyBindingSource.Current("ID_Stav_Pa") <> StavyPalet.Vyskladnena Then
             MsgBox("Paleta " & TblPaletyBindingSource.Current("ID_Palety") & " není vyskladněna", vbOKOnly + vbInformation, "INFORMACE")

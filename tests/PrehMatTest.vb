@@ -163,16 +163,20 @@ Public Class PrehMatTest
     End Sub
 
     <Fact>
-    Public Sub Odstranit_JedinyMaterialNechaPrazdnyPrehledKterySeZnovuOtevre()
+    Public Sub Odstranit_JedinyMaterialNechaPrazdnyPrehledKdeOdstranitAZmenitNicNeudelaji()
         Sql("DELETE FROM tblMaterial WHERE ID_Materialu <> 1")
         Dim zbyva As String = NaUI(Function()
                                        Dim f = Obrazovka()
                                        f.btnOdstranit.PerformClick()
                                        Dim text As String = f.dgvMaterial.RowCount
                                        f.btnZavrit.PerformClick()
-                                       Return text & ";" & Obrazovka().dgvMaterial.RowCount
+                                       f = Obrazovka()
+                                       Klikni(f.btnOdstranit)
+                                       Klikni(f.btnZmenit)
+                                       Klikni(f.Button1)
+                                       Return text & ";" & f.dgvMaterial.RowCount & ";" & RezimEditace(f)
                                    End Function)
-        Assert.Equal("0;0", zbyva)
+        Assert.Equal("0;0;False", zbyva)
         Assert.Empty(Radky("SELECT * FROM tblMaterial"))
     End Sub
 

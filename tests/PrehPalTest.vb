@@ -223,6 +223,19 @@ Public Class PrehPalTest
     End Sub
 
     <Fact>
+    Public Sub PrazdnyPrehled_TlacitkaPaletyNicNeudelaji()
+        Sql("DELETE FROM tblPalety")
+        Dim zpravy = SOdpovedi(DialogResult.OK, Sub()
+                                                    Dim f = Obrazovka()
+                                                    For Each tlacitko In {f.btnZaskladnit, f.btnVyskladnit, f.btnZmenit, f.btnOdstranit}
+                                                        Klikni(tlacitko)
+                                                    Next
+                                                End Sub)
+        Assert.Empty(zpravy)
+        Assert.Empty(Palety())
+    End Sub
+
+    <Fact>
     Public Sub Hledej_NabidneAdresyAEnterPresuneNaPaletu()
         Dim vysledek As String = NaUI(Function()
                                           Dim f = Obrazovka()
