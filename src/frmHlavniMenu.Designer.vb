@@ -30,7 +30,7 @@ Partial Class frmHlavniMenu
         Me.Label2 = New System.Windows.Forms.Label()
         Me.btnKonec = New System.Windows.Forms.Button()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnPrehPal = New System.Windows.Forms.Button()
         Me.btnPrehMat = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Panel1.SuspendLayout()
@@ -125,7 +125,7 @@ Partial Class frmHlavniMenu
         Me.Panel3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Panel3.BackColor = System.Drawing.Color.Wheat
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel3.Controls.Add(Me.Button1)
+        Me.Panel3.Controls.Add(Me.btnPrehPal)
         Me.Panel3.Controls.Add(Me.btnPrehMat)
         Me.Panel3.Controls.Add(Me.Label3)
         Me.Panel3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
@@ -134,16 +134,16 @@ Partial Class frmHlavniMenu
         Me.Panel3.Size = New System.Drawing.Size(192, 176)
         Me.Panel3.TabIndex = 3
         '
-        'Button1
+        'btnPrehPal
         '
-        Me.Button1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.btnPrehPal.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button1.Location = New System.Drawing.Point(39, 91)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(113, 23)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Palety"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnPrehPal.Location = New System.Drawing.Point(39, 91)
+        Me.btnPrehPal.Name = "btnPrehPal"
+        Me.btnPrehPal.Size = New System.Drawing.Size(113, 23)
+        Me.btnPrehPal.TabIndex = 2
+        Me.btnPrehPal.Text = "Palety"
+        Me.btnPrehPal.UseVisualStyleBackColor = True
         '
         'btnPrehMat
         '
@@ -195,7 +195,7 @@ Partial Class frmHlavniMenu
     Friend WithEvents btnMaterial As Button
     Friend WithEvents btnKonec As Button
     Friend WithEvents Panel3 As Panel
-    Friend WithEvents Button1 As Button
+    Friend WithEvents btnPrehPal As Button
     Friend WithEvents btnPrehMat As Button
     Friend WithEvents Label3 As Label
 End Class

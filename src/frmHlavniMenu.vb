@@ -19,10 +19,7 @@ Public Class frmHlavniMenu
         ZobrazChildForm(frmPrehMat)
     End Sub
 
-    ''' <summary>
-    ''' Button1 is the Palety button in the overview panel.
-    ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnPrehPal_Click(sender As Object, e As EventArgs) Handles btnPrehPal.Click
         ZobrazChildForm(frmPrehPal)
     End Sub
 End Class

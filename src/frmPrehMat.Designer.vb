@@ -63,7 +63,7 @@ Partial Class frmPrehMat
         Me.tbIDMat = New System.Windows.Forms.TextBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.pnlUkladani = New System.Windows.Forms.Panel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnVratit = New System.Windows.Forms.Button()
         Me.btnUlozit = New System.Windows.Forms.Button()
         Me.pnlOvladani = New System.Windows.Forms.Panel()
         Me.btnOdstranit = New System.Windows.Forms.Button()
@@ -467,7 +467,7 @@ Partial Class frmPrehMat
         Me.pnlUkladani.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnlUkladani.BackColor = System.Drawing.Color.Ivory
-        Me.pnlUkladani.Controls.Add(Me.Button1)
+        Me.pnlUkladani.Controls.Add(Me.btnVratit)
         Me.pnlUkladani.Controls.Add(Me.btnUlozit)
         Me.pnlUkladani.Enabled = False
         Me.pnlUkladani.Location = New System.Drawing.Point(265, 40)
@@ -475,18 +475,18 @@ Partial Class frmPrehMat
         Me.pnlUkladani.Size = New System.Drawing.Size(259, 67)
         Me.pnlUkladani.TabIndex = 7
         '
-        'Button1
+        'btnVratit
         '
-        Me.Button1.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Button1.Image = My.Resources.Resources.Undo_16x_32
-        Me.Button1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button1.Location = New System.Drawing.Point(142, 19)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Vrátit"
-        Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnVratit.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.btnVratit.Image = My.Resources.Resources.Undo_16x_32
+        Me.btnVratit.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnVratit.Location = New System.Drawing.Point(142, 19)
+        Me.btnVratit.Name = "btnVratit"
+        Me.btnVratit.Size = New System.Drawing.Size(75, 23)
+        Me.btnVratit.TabIndex = 1
+        Me.btnVratit.Text = "Vrátit"
+        Me.btnVratit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnVratit.UseVisualStyleBackColor = True
         '
         'btnUlozit
         '
@@ -752,7 +752,7 @@ Partial Class frmPrehMat
     Friend WithEvents tbKomentar As System.Windows.Forms.TextBox
     Friend WithEvents pnlUkladani As System.Windows.Forms.Panel
     Friend WithEvents btnUlozit As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnVratit As System.Windows.Forms.Button
     Friend WithEvents pnlItems As System.Windows.Forms.Panel
     Friend WithEvents cmbMerna As System.Windows.Forms.ComboBox
     Friend WithEvents tbIDMat As System.Windows.Forms.TextBox

@@ -162,7 +162,7 @@ Public Class frmPrehMat
     End Sub
 
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub btnVratit_Click(sender As System.Object, e As System.EventArgs) Handles btnVratit.Click
         ' This reverts pending changes and drops a row added by AddNew.
         Me.TblMaterialBindingSource.CancelEdit()
         RezimEditace(False)

@@ -12,7 +12,7 @@ Public Class PrehPalTest
     End Sub
 
     Private Shared Function Obrazovka() As Global.Sklad.frmPrehPal
-        Return Otevri(Of Global.Sklad.frmPrehPal)(Function(m) m.Button1)
+        Return Otevri(Of Global.Sklad.frmPrehPal)(Function(m) m.btnPrehPal)
     End Function
 
     ''' <summary>Přejde v přehledu na paletu s daným číslem.</summary>
