@@ -3,8 +3,7 @@ Public Class frmPrehPal
     Private TblMaterialBindingSourceCopy As BindingSource
 
     ''' <summary>
-    ''' These values must match the ID_Stav_Pa keys in tblStavyPalet. refreshZaskVyskl uses the same
-    ''' numbers as literals 1, 2 and 3, so a change here has to be made there too.
+    ''' These values must match the ID_Stav_Pa keys in tblStavyPalet.
     ''' </summary>
     Public Enum StavyPalet
         Zadny = 0
@@ -93,18 +92,18 @@ Public Class frmPrehPal
         ' Each button's text names the state it leads to. In stock and out of stock never switch
         ' directly to each other; both pass through transit.
         Select Case nStav
-            Case 1
+            Case StavyPalet.Zaskladnena
                 btnZaskladnit.Enabled = False
                 btnVyskladnit.Enabled = True
                 btnZaskladnit.Text = "Zaskladnit"
                 btnVyskladnit.Text = "Vyskladnit do dopravy"
 
-            Case 2
+            Case StavyPalet.Vyskladnena
                 btnZaskladnit.Enabled = True
                 btnVyskladnit.Enabled = False
                 btnZaskladnit.Text = "Zaskladnit do dopravy"
                 btnVyskladnit.Text = "Vyskladnit"
-            Case 3
+            Case StavyPalet.VDoprave
                 btnZaskladnit.Enabled = True
                 btnVyskladnit.Enabled = True
                 btnZaskladnit.Text = "Zaskladnit"
@@ -268,7 +267,7 @@ Public Class frmPrehPal
             .ID_PaletyColumn.DefaultValue = nPalID + 1
             .Adr_UloColumn.DefaultValue = "Mimo"
             .ID_Typ_PaletyColumn.DefaultValue = 1
-            .ID_Stav_PaColumn.DefaultValue = 1
+            .ID_Stav_PaColumn.DefaultValue = StavyPalet.Zaskladnena
             .Mnoz_PaColumn.DefaultValue = 0
             .KomentColumn.DefaultValue = ""
         End With
