@@ -63,12 +63,12 @@ Public Class frmPalety
 
         Select Case grid.Columns(e.ColumnIndex).DataPropertyName
 
-            Case "ID_Typ_Palety".ToString
+            Case "ID_Typ_Palety"
 
                 '"Everything" != "Nothing"
                 e.Cancel = Not JeCokoliv(e, grid)
 
-            Case "ID_Stav_Pa".ToString
+            Case "ID_Stav_Pa"
                 e.Cancel = Not JeCokoliv(e, grid)
 
             Case "ID_Palety", "Mnoz_Pa"

@@ -46,7 +46,7 @@ Public Class frmPrehMat
     Private Sub rbRaditNazevMat_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbRaditNazevMat.CheckedChanged
         RefreshRazeni()
     End Sub
-    Private Sub TblMaterialDataGridView_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMaterial.Sorted
+    Private Sub dgvMaterial_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMaterial.Sorted
         ' Keeps the radio buttons in line with a sort made by clicking a grid header. Column 0 is
         ' the number and column 1 is the name.
         Me.rbRaditCisloMat.Checked = dgvMaterial.SortedColumn.Index = 0

@@ -153,13 +153,12 @@ Public Class frmPrehPal
         Dim dgr As DataGridView = sender
         Dim drw As DataGridViewRow
         drw = dgr.Rows(e.RowIndex)
-        Dim newDataGridCellStyle As New DataGridViewCellStyle 'je to Class. Pokud je Struct, pak toto měnit nelze.
 
         Try
             ' Select Case compares the Object with the enum's integer values. A DBNull state
             ' raises an error, which is caught, and that row keeps its current colour.
-            Dim progress As Object = dgr.Rows(e.RowIndex).Cells("colStav").Value
-            Select Case progress
+            Dim stav As Object = dgr.Rows(e.RowIndex).Cells("colStav").Value
+            Select Case stav
                 Case StavyPalet.Zaskladnena
 
                     drw.DefaultCellStyle.BackColor = System.Drawing.Color.LightGoldenrodYellow
